@@ -1,0 +1,4 @@
+Partial Class FDashboard
+    Inherits System.Windows.Forms.Form
+
+End Class

@@ -1,0 +1,4 @@
+Partial Class FFinancial
+    Inherits DevExpress.XtraEditors.XtraForm
+
+End Class
