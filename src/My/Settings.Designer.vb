@@ -44,6 +44,7 @@ Namespace My
         End Property
         
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Data Source=127.0.0.1,14330;Initial Catalog=DALRIVIO;User ID=dalrivio;Password=dalrivio;Encrypt=False;Connection Timeout=30;"),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
         Public Property LiveConnectionString() As String
             Get
@@ -55,6 +56,7 @@ Namespace My
         End Property
         
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("GB"),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
         Public Property MyCountryCustomsCode() As String
             Get
@@ -66,6 +68,7 @@ Namespace My
         End Property
         
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute(""),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
         Public Property MyCompanyName() As String
             Get
@@ -77,6 +80,7 @@ Namespace My
         End Property
         
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute(""),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
         Public Property CompanyCreatedDate() As String
             Get
@@ -88,6 +92,7 @@ Namespace My
         End Property
         
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute(""),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
         Public Property FirstName() As String
             Get
@@ -99,6 +104,7 @@ Namespace My
         End Property
         
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute(""),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
         Public Property LastName() As String
             Get
@@ -110,6 +116,7 @@ Namespace My
         End Property
         
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute(""),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
         Public Property TechnicalContactFirstName() As String
             Get
@@ -121,6 +128,7 @@ Namespace My
         End Property
         
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute(""),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
         Public Property TechnicalContactLastName() As String
             Get
@@ -132,6 +140,7 @@ Namespace My
         End Property
         
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute(""),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
         Public Property TechnicalContactEmail() As String
             Get
@@ -143,6 +152,7 @@ Namespace My
         End Property
         
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute(""),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
         Public Property CompanyReferenceNumber() As String
             Get
@@ -154,6 +164,7 @@ Namespace My
         End Property
         
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute(""),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
         Public Property CompanyLogo() As String
             Get
@@ -165,6 +176,7 @@ Namespace My
         End Property
         
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute(""),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
         Public Property Developer() As String
             Get
@@ -172,6 +184,174 @@ Namespace My
             End Get
             Set
                 Me("Developer") = value
+            End Set
+        End Property
+        
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute(""),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+        Public Property MyEmailAddress() As String
+            Get
+                Return CType(Me("MyEmailAddress"),String)
+            End Get
+            Set
+                Me("MyEmailAddress") = value
+            End Set
+        End Property
+        
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute(""),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+        Public Property MyPassword() As String
+            Get
+                Return CType(Me("MyPassword"),String)
+            End Get
+            Set
+                Me("MyPassword") = value
+            End Set
+        End Property
+        
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("0"),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+        Public Property MyUserID() As Integer
+            Get
+                Return CType(Me("MyUserID"),Integer)
+            End Get
+            Set
+                Me("MyUserID") = value
+            End Set
+        End Property
+        
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("164, 214, 81"),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+        Public Property TopPanelColor() As Global.System.Drawing.Color
+            Get
+                Return CType(Me("TopPanelColor"),Global.System.Drawing.Color)
+            End Get
+            Set
+                Me("TopPanelColor") = value
+            End Set
+        End Property
+        
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("2"),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+        Public Property FirstDayOfWeek() As Integer
+            Get
+                Return CType(Me("FirstDayOfWeek"),Integer)
+            End Get
+            Set
+                Me("FirstDayOfWeek") = value
+            End Set
+        End Property
+        
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("DevExpress Dark Style"),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+        Public Property DevExpressSkinName() As String
+            Get
+                Return CType(Me("DevExpressSkinName"),String)
+            End Get
+            Set
+                Me("DevExpressSkinName") = value
+            End Set
+        End Property
+        
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("SIMPLE (Single Item)"),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+        Public Property DefaultBookingViewer() As String
+            Get
+                Return CType(Me("DefaultBookingViewer"),String)
+            End Get
+            Set
+                Me("DefaultBookingViewer") = value
+            End Set
+        End Property
+        
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("PORTRAIT"),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+        Public Property DefaultPrintingOrientation() As String
+            Get
+                Return CType(Me("DefaultPrintingOrientation"),String)
+            End Get
+            Set
+                Me("DefaultPrintingOrientation") = value
+            End Set
+        End Property
+        
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("14"),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+        Public Property TripRangeDays() As Integer
+            Get
+                Return CType(Me("TripRangeDays"),Integer)
+            End Get
+            Set
+                Me("TripRangeDays") = value
+            End Set
+        End Property
+        
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("1"),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+        Public Property MyCountryCurrencyKey() As Integer
+            Get
+                Return CType(Me("MyCountryCurrencyKey"),Integer)
+            End Get
+            Set
+                Me("MyCountryCurrencyKey") = value
+            End Set
+        End Property
+        
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("1"),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+        Public Property MyCompanyNameKey() As Integer
+            Get
+                Return CType(Me("MyCompanyNameKey"),Integer)
+            End Get
+            Set
+                Me("MyCompanyNameKey") = value
+            End Set
+        End Property
+        
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("DefaultEndpointsProtocol=http;AccountName=dalrivio;AccountKey=ZGFscml2aW8tc3RhbmQtaW4ta2V5;FileEndpoint=http://127.0.0.1:10004/dalrivio;"),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+        Public Property AzureStorageAccount() As String
+            Get
+                Return CType(Me("AzureStorageAccount"),String)
+            End Get
+            Set
+                Me("AzureStorageAccount") = value
+            End Set
+        End Property
+        
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("documents"),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+        Public Property AzureShareName() As String
+            Get
+                Return CType(Me("AzureShareName"),String)
+            End Get
+            Set
+                Me("AzureShareName") = value
+            End Set
+        End Property
+        
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Documents"),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+        Public Property AzureDocumentDirectory() As String
+            Get
+                Return CType(Me("AzureDocumentDirectory"),String)
+            End Get
+            Set
+                Me("AzureDocumentDirectory") = value
             End Set
         End Property
     End Class
