@@ -277,7 +277,7 @@ Public Class ClsDALRIVIOUtilities
         Try
 
             ' Setup new SMTP client to use
-            Dim SMTP As New SmtpClient("smtp.office365.com")
+            Dim SMTP As New SmtpClient(My.Settings.SmtpHost)
             SMTP.UseDefaultCredentials = False
 
             ' Setup new credentials
@@ -292,7 +292,7 @@ Public Class ClsDALRIVIOUtilities
 
             ' With port 587 and EnableSsl, SmtpClient upgrades the plain connection through
             ' STARTTLS. It does not support implicit TLS.
-            SMTP.TargetName = "STARTTLS/smtp.office365.com"
+            SMTP.TargetName = "STARTTLS/" & My.Settings.SmtpHost
             SMTP.EnableSsl = True
             ' The timeout is in milliseconds, so Send waits up to 60 seconds.
             SMTP.Timeout = 60000
@@ -353,13 +353,13 @@ Partial Public Class ClsDALRIVIOUtilities
         Select Case Endpoint
 
             Case "AuthenticateTMSLicense"
-                URL = "https://api.licensing.example/tms-authenticate-license"
+                URL = My.Settings.LicenseServerUrl
 
             Case "SomethingElse"
-                URL = "https://api.licensing.example/tms-authenticate-license"
+                URL = My.Settings.LicenseServerUrl
 
             Case Else
-                URL = "https://api.licensing.example/tms-authenticate-license"
+                URL = My.Settings.LicenseServerUrl
 
         End Select
 

@@ -15,7 +15,7 @@ Public Class ClsLocations
         Dim Time As String
 
         System.Net.ServicePointManager.SecurityProtocol = Net.SecurityProtocolType.Tls12
-        Dim request As System.Net.HttpWebRequest = System.Net.WebRequest.Create("https://router.hereapi.com/v8/routes?apiKey=YOUR_HERE_ROUTING_API_KEY&transportMode=truck&origin=" & StartPoint & "&destination=" & Destination & "&return=summary")
+        Dim request As System.Net.HttpWebRequest = System.Net.WebRequest.Create(My.Settings.HereRouterUrl & "?apiKey=YOUR_HERE_ROUTING_API_KEY&transportMode=truck&origin=" & StartPoint & "&destination=" & Destination & "&return=summary")
 
         Dim response As System.Net.HttpWebResponse = request.GetResponse()
 
@@ -63,7 +63,7 @@ Public Class ClsLocations
         Dim XMLDistance As String
         Try
             System.Net.ServicePointManager.SecurityProtocol = Net.SecurityProtocolType.Tls12
-            Dim request As System.Net.HttpWebRequest = System.Net.WebRequest.Create("https://geocoder.ls.hereapi.com/6.2/geocode.json?apiKey=YOUR_HERE_GEOCODING_API_KEY&searchtext=" & PostCode)
+            Dim request As System.Net.HttpWebRequest = System.Net.WebRequest.Create(My.Settings.HereGeocoderUrl & "?apiKey=YOUR_HERE_GEOCODING_API_KEY&searchtext=" & PostCode)
 
             Dim response As System.Net.HttpWebResponse = request.GetResponse()
 

@@ -193,7 +193,7 @@ Public Class FVehicle
         Dim HTTPPostResponce As String = "0"
         Try
             Dim vehref As String = Replace(Trim(txtVehicleReg.Text), " ", "")
-            Dim request As HttpWebRequest = DirectCast(WebRequest.Create("https://beta.check-mot.service.gov.uk/trade/vehicles/mot-tests" & "\?registration=" & vehref), HttpWebRequest)
+            Dim request As HttpWebRequest = DirectCast(WebRequest.Create(My.Settings.MotTestsUrl & "\?registration=" & vehref), HttpWebRequest)
 
             request.Method = "GET"
             request.ContentType = "application/json+v6"
@@ -247,7 +247,7 @@ Public Class FVehicle
         Dim HTTPPostResponce As String = "0"
         Try
             Dim vehref As String = Replace(Trim(txtVehicleReg.Text), " ", "")
-            Dim request As HttpWebRequest = DirectCast(WebRequest.Create("https://beta.check-mot.service.gov.uk/trade/vehicles/annual-tests" & "?registrations=" & vehref), HttpWebRequest)
+            Dim request As HttpWebRequest = DirectCast(WebRequest.Create(My.Settings.AnnualTestsUrl & "?registrations=" & vehref), HttpWebRequest)
 
             request.Method = "GET"
             request.ContentType = "application/json+v6"
@@ -299,7 +299,7 @@ Public Class FVehicle
 
             Dim serializedJson = System.Text.Encoding.UTF8.GetBytes(json_request)
 
-            Dim request As WebRequest = WebRequest.Create("https://driver-vehicle-licensing.api.gov.uk/vehicle-enquiry/v1/vehicles")
+            Dim request As WebRequest = WebRequest.Create(My.Settings.VehicleEnquiryUrl)
 
             ' Must allow re-use of the HTTP header
             request.PreAuthenticate = True

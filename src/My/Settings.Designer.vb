@@ -308,7 +308,7 @@ Namespace My
         End Property
         
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("1"),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("3"),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
         Public Property MyCompanyNameKey() As Integer
             Get
@@ -352,6 +352,90 @@ Namespace My
             End Get
             Set
                 Me("AzureDocumentDirectory") = value
+            End Set
+        End Property
+        
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("https://api.licensing.example/tms-authenticate-license"),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+        Public Property LicenseServerUrl() As String
+            Get
+                Return CType(Me("LicenseServerUrl"),String)
+            End Get
+            Set
+                Me("LicenseServerUrl") = value
+            End Set
+        End Property
+        
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("https://geocoder.ls.hereapi.com/6.2/geocode.json"),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+        Public Property HereGeocoderUrl() As String
+            Get
+                Return CType(Me("HereGeocoderUrl"),String)
+            End Get
+            Set
+                Me("HereGeocoderUrl") = value
+            End Set
+        End Property
+        
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("https://router.hereapi.com/v8/routes"),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+        Public Property HereRouterUrl() As String
+            Get
+                Return CType(Me("HereRouterUrl"),String)
+            End Get
+            Set
+                Me("HereRouterUrl") = value
+            End Set
+        End Property
+        
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("https://driver-vehicle-licensing.api.gov.uk/vehicle-enquiry/v1/vehicles"),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+        Public Property VehicleEnquiryUrl() As String
+            Get
+                Return CType(Me("VehicleEnquiryUrl"),String)
+            End Get
+            Set
+                Me("VehicleEnquiryUrl") = value
+            End Set
+        End Property
+        
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("https://beta.check-mot.service.gov.uk/trade/vehicles/mot-tests"),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+        Public Property MotTestsUrl() As String
+            Get
+                Return CType(Me("MotTestsUrl"),String)
+            End Get
+            Set
+                Me("MotTestsUrl") = value
+            End Set
+        End Property
+        
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("https://beta.check-mot.service.gov.uk/trade/vehicles/annual-tests"),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+        Public Property AnnualTestsUrl() As String
+            Get
+                Return CType(Me("AnnualTestsUrl"),String)
+            End Get
+            Set
+                Me("AnnualTestsUrl") = value
+            End Set
+        End Property
+        
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("smtp.office365.com"),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+        Public Property SmtpHost() As String
+            Get
+                Return CType(Me("SmtpHost"),String)
+            End Get
+            Set
+                Me("SmtpHost") = value
             End Set
         End Property
     End Class
