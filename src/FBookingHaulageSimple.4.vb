@@ -14,8 +14,8 @@ Partial Public Class FBookingHaulageSimple
                 ' Each row pairs an @-prefixed parameter name with its value. The Object column
                 ' lets one table carry strings, numbers, dates and Nothing.
                 Dim InsertParams As New DataTable
-                InsertParams.Columns.Add("Name", Type.GetType("System.String"))
-                InsertParams.Columns.Add("Value", Type.GetType("System.Object"))
+                InsertParams.Columns.Add("Name", System.Type.GetType("System.String"))
+                InsertParams.Columns.Add("Value", System.Type.GetType("System.Object"))
 
                 InsertParams.Rows.Add("@CustomerKey", LookUpCustomer.GetColumnValue("DirectoryKey"))
                 InsertParams.Rows.Add("@CustomerReference", txtCustomerReference.Text)
@@ -61,8 +61,8 @@ Partial Public Class FBookingHaulageSimple
 
                 'Insert a booking item
                 Dim BookingItemParams As New DataTable
-                BookingItemParams.Columns.Add("Name", Type.GetType("System.String"))
-                BookingItemParams.Columns.Add("Value", Type.GetType("System.Object"))
+                BookingItemParams.Columns.Add("Name", System.Type.GetType("System.String"))
+                BookingItemParams.Columns.Add("Value", System.Type.GetType("System.Object"))
 
                 BookingItemParams.Rows.Add("@BookingKey", BookingKey)
                 ' CInt and CDec throw on empty or non-numeric text, and by this point the booking
@@ -92,8 +92,8 @@ Partial Public Class FBookingHaulageSimple
 
                 'Insert into haulage load table
                 Dim InsertParams2 As New DataTable
-                InsertParams2.Columns.Add("Name", Type.GetType("System.String"))
-                InsertParams2.Columns.Add("Value", Type.GetType("System.Object"))
+                InsertParams2.Columns.Add("Name", System.Type.GetType("System.String"))
+                InsertParams2.Columns.Add("Value", System.Type.GetType("System.Object"))
 
                 InsertParams2.Rows.Add("@BookingItemkey", BookingItemKey)
                 InsertParams2.Rows.Add("@Quantity", CInt(TxtQty.Text))
@@ -140,8 +140,8 @@ Partial Public Class FBookingHaulageSimple
 
                 'update status to Confirmed
                 Dim UpdateParams As New DataTable
-                UpdateParams.Columns.Add("Name", Type.GetType("System.String"))
-                UpdateParams.Columns.Add("Value", Type.GetType("System.Object"))
+                UpdateParams.Columns.Add("Name", System.Type.GetType("System.String"))
+                UpdateParams.Columns.Add("Value", System.Type.GetType("System.Object"))
 
                 UpdateParams.Rows.Add("@BookingKey", BookingKey)
                 ' A new booking goes straight to status 2 (Confirmed) once its item and load
@@ -155,8 +155,8 @@ Partial Public Class FBookingHaulageSimple
                 'ADD COST AND REVENUE IF BILLING RATE IS NOT ZERO
                 If TxtRate.Text <> "0" Then
                     Dim InsertParams4 As New DataTable
-                    InsertParams4.Columns.Add("Name", Type.GetType("System.String"))
-                    InsertParams4.Columns.Add("Value", Type.GetType("System.Object"))
+                    InsertParams4.Columns.Add("Name", System.Type.GetType("System.String"))
+                    InsertParams4.Columns.Add("Value", System.Type.GetType("System.Object"))
 
                     InsertParams4.Rows.Add("@CostRevenueTypeKey", 1)
                     InsertParams4.Rows.Add("@CustomerSupplierKey", CustomerKey)
@@ -180,8 +180,8 @@ Partial Public Class FBookingHaulageSimple
                 BookingType = 2
 
                 Dim EventParams As New DataTable
-                EventParams.Columns.Add("Name", Type.GetType("System.String"))
-                EventParams.Columns.Add("Value", Type.GetType("System.Object"))
+                EventParams.Columns.Add("Name", System.Type.GetType("System.String"))
+                EventParams.Columns.Add("Value", System.Type.GetType("System.Object"))
 
                 ' Event type 15 records creation and carries the booking key as its reference.
                 EventParams.Rows.Add("@EventType", 15)
@@ -233,8 +233,8 @@ Partial Public Class FBookingHaulageSimple
 
 
                 Dim UpdateParams As New DataTable
-                UpdateParams.Columns.Add("Name", Type.GetType("System.String"))
-                UpdateParams.Columns.Add("Value", Type.GetType("System.Object"))
+                UpdateParams.Columns.Add("Name", System.Type.GetType("System.String"))
+                UpdateParams.Columns.Add("Value", System.Type.GetType("System.Object"))
                 Dim MyZKUtilities As New ClsDALRIVIOUtilities
 
                 UpdateParams.Rows.Add("@BookingKey", BookingKey)
@@ -286,8 +286,8 @@ Partial Public Class FBookingHaulageSimple
                 'Update the booking item
 
                 Dim UpdateParamsItem As New DataTable
-                UpdateParamsItem.Columns.Add("Name", Type.GetType("System.String"))
-                UpdateParamsItem.Columns.Add("Value", Type.GetType("System.Object"))
+                UpdateParamsItem.Columns.Add("Name", System.Type.GetType("System.String"))
+                UpdateParamsItem.Columns.Add("Value", System.Type.GetType("System.Object"))
 
                 UpdateParamsItem.Rows.Add("@BookingItemKey", CInt(TxtItemKey.Text))
                 UpdateParamsItem.Rows.Add("@Quantity", CInt(TxtQty.Text))
@@ -308,8 +308,8 @@ Partial Public Class FBookingHaulageSimple
                 ' Update the HaulageLoad table
                 Dim MyColUTil3 As New ClsDALRIVIOUtilities
                 Dim UpdateParams2 As New DataTable
-                UpdateParams2.Columns.Add("Name", Type.GetType("System.String"))
-                UpdateParams2.Columns.Add("Value", Type.GetType("System.Object"))
+                UpdateParams2.Columns.Add("Name", System.Type.GetType("System.String"))
+                UpdateParams2.Columns.Add("Value", System.Type.GetType("System.Object"))
 
                 UpdateParams2.Rows.Add("@Loadkey", CInt(TxtLoadKey.Text))
                 UpdateParams2.Rows.Add("@Quantity", CInt(TxtQty.Text))
@@ -365,8 +365,8 @@ Partial Public Class FBookingHaulageSimple
                     CeBookingComplete.ForeColor = Color.Green
 
                     Dim EventParams As New DataTable
-                    EventParams.Columns.Add("Name", Type.GetType("System.String"))
-                    EventParams.Columns.Add("Value", Type.GetType("System.Object"))
+                    EventParams.Columns.Add("Name", System.Type.GetType("System.String"))
+                    EventParams.Columns.Add("Value", System.Type.GetType("System.Object"))
 
                     EventParams.Rows.Add("@EventType", 3)
                     EventParams.Rows.Add("@EventBy", My.Settings.MyEmailAddress)
