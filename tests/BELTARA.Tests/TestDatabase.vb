@@ -12,9 +12,12 @@ Public Module TestDatabase
     Public Sub Prepare()
         Dim settings = Global.BELTARA.My.Settings
         settings.LiveConnectionString = CStr(settings.Properties("LiveConnectionString").DefaultValue)
+        ' BELTARA_SQL_PORT and BELTARA_DB point the tests at another stand-in and its database.
+        Dim port = Environment.GetEnvironmentVariable("BELTARA_SQL_PORT")
+        If port <> "" Then settings.LiveConnectionString = settings.LiveConnectionString.Replace(",14330;", "," & port & ";")
         If Loaded Then Return
 
-        Dim psql As New ProcessStartInfo("psql", "-X -q -v ON_ERROR_STOP=1 -h 127.0.0.1 -p 5432 -U dalrivio -d dalrivio -f TestData.sql") With {
+        Dim psql As New ProcessStartInfo("psql", "-X -q -v ON_ERROR_STOP=1 -h 127.0.0.1 -p 5432 -U dalrivio -d " & If(Environment.GetEnvironmentVariable("BELTARA_DB"), "dalrivio") & " -f TestData.sql") With {
             .WorkingDirectory = TestContext.CurrentContext.TestDirectory,
             .UseShellExecute = False,
             .RedirectStandardOutput = True,
