@@ -227,6 +227,18 @@ Namespace DevExpress.XtraEditors
             TextAlign = AlignOf(h, v)
         End Sub
 
+        ''' <summary>Mono's Label leaves out a line taller than the label; the suite's label draws it, clipped.</summary>
+        Protected Overrides Sub OnPaint(e As PaintEventArgs)
+            If AutoSize OrElse Image IsNot Nothing OrElse Font.Height <= ClientSize.Height Then
+                MyBase.OnPaint(e)
+                Return
+            End If
+            Dim a = CInt(TextAlign)
+            Dim flags = TextFormatFlags.WordBreak Or If(UseMnemonic, TextFormatFlags.Default, TextFormatFlags.NoPrefix) Or
+                        If((a And &H444) <> 0, TextFormatFlags.Right, If((a And &H222) <> 0, TextFormatFlags.HorizontalCenter, TextFormatFlags.Left))
+            TextRenderer.DrawText(e.Graphics, Text, Font, ClientRectangle, If(Enabled, ForeColor, SystemColors.GrayText), flags)
+        End Sub
+
         Friend Shared Function AlignOf(h As HorzAlignment, v As VertAlignment) As ContentAlignment
             Dim col = If(h = HorzAlignment.Center, 1, If(h = HorzAlignment.Far, 2, 0))
             Dim row = If(v = VertAlignment.Center, 1, If(v = VertAlignment.Bottom, 2, 0))
