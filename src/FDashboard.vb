@@ -7,7 +7,7 @@ Imports DevExpress.XtraTab
 Partial Public Class FDashboard
     Inherits System.Windows.Forms.Form
 
-    Private Sub FDashboard_Load(sender As System.Object, e As System.EventArgs)
+    Private Sub FDashboard_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
 
         TopPanel.BackColor = My.Settings.TopPanelColor
         TxtMyCompany.Text = My.Settings.MyCompanyName

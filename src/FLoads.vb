@@ -29,12 +29,12 @@ Public Class FLoads
         Dim dalrivioGeneric As New clsDALRIVIOData
         dt = dalrivioGeneric.SelectData(My.Settings.LiveConnectionString, "DALRIVIO_Select_Deliveries_UnDelivered_List", SearchCriteria)
 
-        ' When the query returns no rows, the grid keeps whatever it showed before.
+        ' When the query returns no rows, the grid is emptied too.
         If dt.Rows.Count <> 0 Then
 
             GcLoadList.DataSource = dt
         Else
-
+            GcLoadList.DataSource = dt
         End If
     End Sub
 

@@ -297,6 +297,7 @@ Public Class FLogin
                         If Retries > 3 Then
                             MyUtilities.TerminateApp()
                             Application.Exit()
+                            Exit Sub
                         Else
                             Exit Sub
                         End If
@@ -362,6 +363,6 @@ Public Class FLogin
     End Sub
 
     Private Sub HyperlinkLabelControl1_Click(sender As Object, e As EventArgs) Handles HyperlinkLabelControl1.Click
-        System.Diagnostics.Process.Start("https://tms.vendor.example/request-password-reset")
+        System.Diagnostics.Process.Start(My.Settings.PasswordResetUrl)
     End Sub
 End Class

@@ -7,7 +7,7 @@ Public Class FUpdate
     Private Sub GetAnnouncements()
         ' Set before navigating so the page's script errors raise no dialog boxes.
         WBAnnouncements.ScriptErrorsSuppressed = True
-        WBAnnouncements.Navigate("https://updates.example/announcements")
+        WBAnnouncements.Navigate(My.Settings.AnnouncementsUrl)
     End Sub
 
     Private Sub BtnClose_Click(sender As Object, e As EventArgs) Handles BtnClose.Click

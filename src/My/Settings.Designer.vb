@@ -438,6 +438,30 @@ Namespace My
                 Me("SmtpHost") = value
             End Set
         End Property
+        
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("https://tms.vendor.example/request-password-reset"),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+        Public Property PasswordResetUrl() As String
+            Get
+                Return CType(Me("PasswordResetUrl"),String)
+            End Get
+            Set
+                Me("PasswordResetUrl") = value
+            End Set
+        End Property
+        
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("https://updates.example/announcements"),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+        Public Property AnnouncementsUrl() As String
+            Get
+                Return CType(Me("AnnouncementsUrl"),String)
+            End Get
+            Set
+                Me("AnnouncementsUrl") = value
+            End Set
+        End Property
     End Class
 End Namespace
 
