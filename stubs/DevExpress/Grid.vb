@@ -744,7 +744,7 @@ Namespace DevExpress.XtraGrid.Views.Grid
         Friend Sub Bind()
             If Grid Is Nothing Then Return
             If BoundTable() IsNot Nothing AndAlso Columns.Any(Function(c) c.GroupIndex >= 0) Then
-                _groups = New List(Of GroupRow)
+                _groups = New List(Of GroupRow) : _topGroups = Nothing
                 Grid.BoundSource = Nothing
                 SyncColumns()
                 Regroup()
@@ -858,6 +858,8 @@ Namespace DevExpress.XtraGrid.Views.Grid
                     For Each dgc In wanted
                         Grid.Columns.Add(dgc)
                     Next
+                    ' Grouped rows lose their cells with the columns: they are filled again.
+                    If _topGroups IsNot Nothing Then ShowGroupedRows()
                 End If
                 ' Left-fixed columns stay in view while scrolling sideways.
                 For Each gc In ordered
