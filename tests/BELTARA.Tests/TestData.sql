@@ -22,3 +22,47 @@ FROM (VALUES
 ) AS v (email, group_key, is_current)
 JOIN users u ON u.email = v.email
 WHERE NOT EXISTS (SELECT 1 FROM users_groups m WHERE m.user_key = u.user_key AND m.group_key = v.group_key);
+
+-- Tree and reports: a haulier and a customer; an own vehicle whose trip (started today) carries two
+-- loads of one complete booking, one delivered; the booking's open revenue line (for the customer)
+-- and its cost line (from the haulier), delivered on 5 March 2024.
+INSERT INTO directory (name, town, is_customer, is_supplier, is_road_carrier)
+SELECT v.name, v.town, v.customer, NOT v.customer, NOT v.customer
+FROM (VALUES ('TREE TEST HAULIER LTD', 'HULL', false), ('TREE TEST CUSTOMER LTD', 'GRIMSBY', true)) AS v (name, town, customer)
+WHERE NOT EXISTS (SELECT 1 FROM directory d WHERE d.name = v.name);
+
+INSERT INTO vehicles (vehicle_reg, vehicle_type_key, default_driver_key)
+SELECT 'TR33 TST', 2, (SELECT user_key FROM users WHERE email = 'test.driver@tests.example')
+WHERE NOT EXISTS (SELECT 1 FROM vehicles WHERE vehicle_reg = 'TR33 TST');
+
+INSERT INTO trips (haulier_key, vehicle_key, driver_key, trip_instructions)
+SELECT 3, v.vehicle_key, v.default_driver_key, 'TREE TEST TRIP'
+FROM vehicles v WHERE v.vehicle_reg = 'TR33 TST'
+  AND NOT EXISTS (SELECT 1 FROM trips WHERE trip_instructions = 'TREE TEST TRIP');
+UPDATE trips SET trip_start_date = current_date WHERE trip_instructions = 'TREE TEST TRIP';
+
+INSERT INTO bookings (status_key, customer_key, customer_reference, collect_town, deliver_town, deliver_date)
+SELECT 4, d.directory_key, 'TREE-REPORT-1', 'GRIMSBY', 'LEEDS', DATE '2024-03-05'
+FROM directory d WHERE d.name = 'TREE TEST CUSTOMER LTD'
+  AND NOT EXISTS (SELECT 1 FROM bookings WHERE customer_reference = 'TREE-REPORT-1');
+
+INSERT INTO booking_items (booking_key, quantity, package_description, weight)
+SELECT b.booking_key, 2, 'PALLETS', 1200
+FROM bookings b WHERE b.customer_reference = 'TREE-REPORT-1'
+  AND NOT EXISTS (SELECT 1 FROM booking_items i WHERE i.booking_key = b.booking_key);
+
+INSERT INTO loads (booking_item_key, trip_key, status_key, quantity, weight, collect_town, deliver_town)
+SELECT i.booking_item_key, t.trip_key, v.status_key, 1, 600, 'GRIMSBY', 'LEEDS'
+FROM (VALUES (2), (4)) AS v (status_key)
+CROSS JOIN booking_items i JOIN bookings b ON b.booking_key = i.booking_key
+CROSS JOIN trips t
+WHERE b.customer_reference = 'TREE-REPORT-1' AND t.trip_instructions = 'TREE TEST TRIP'
+  AND NOT EXISTS (SELECT 1 FROM loads l WHERE l.trip_key = t.trip_key AND l.status_key = v.status_key);
+
+INSERT INTO cost_revenue (cost_revenue_type_key, customer_supplier_key, booking_key, currency_key, currency_amount, local_amount)
+SELECT v.type_key, d.directory_key, b.booking_key, 1, v.amount, v.amount
+FROM (VALUES (1, 'TREE TEST CUSTOMER LTD', 400.00), (2, 'TREE TEST HAULIER LTD', -250.00)) AS v (type_key, name, amount)
+JOIN directory d ON d.name = v.name
+CROSS JOIN bookings b
+WHERE b.customer_reference = 'TREE-REPORT-1'
+  AND NOT EXISTS (SELECT 1 FROM cost_revenue c WHERE c.booking_key = b.booking_key AND c.cost_revenue_type_key = v.type_key);
