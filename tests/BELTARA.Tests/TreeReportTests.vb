@@ -67,9 +67,12 @@ Public Class TreeReportTests
     End Sub
 
     <Test>
-    Public Sub TripsTreeDoubleClickBelowTheNodesDrillsNothing()
+    Public Sub TripsTreeHitsTheNodeUnderThePointAndNothingBelow()
         Dim trips = OpenTrips()
         Dim last = trips.tlVehicles.Nodes.LastNode
+        Dim onLast = trips.tlVehicles.CalcHitInfo(New Point(last.Bounds.X + 4, last.Bounds.Y + 2))
+        Assert.AreSame(last, onLast.Node)
+        Assert.AreEqual(DevExpress.XtraTreeList.HitInfoType.Cell, onLast.HitInfoType)
         Dim below As New Point(10, last.Bounds.Bottom + 20)
         Assert.IsNull(trips.tlVehicles.CalcHitInfo(below).Node)
         DoubleClick(trips.tlVehicles, below)
