@@ -69,6 +69,8 @@ Public Class FVehicle
     ''' </summary>
     Private Sub BtnDVLALookup_Click(sender As Object, e As EventArgs) Handles BtnDVLALookup.Click
         VESRequest()
+        DVLALookup()
+        DVSALookup()
         MessageBox.Show("DVLA Database Lookup Completed")
     End Sub
 
@@ -139,6 +141,7 @@ Public Class FVehicle
             Catch ex As Exception
                 Dim SendEmail As New ClsDALRIVIOUtilities
                 SendEmail.SendErrorEmail("Error Adding New Vehicle: " & VehicleValue, "N/A", My.Settings.MyEmailAddress, "N/A", ex.Message)
+                Exit Sub
             End Try
 
         ElseIf ViewMode = "Edit" Then
@@ -163,16 +166,16 @@ Public Class FVehicle
                 XtraMessageBox.Show("Vehicle Updated Successfully!", "Info", MessageBoxButtons.OK, MessageBoxIcon.Information)
             Catch ex As Exception
                 Dim SendEmail As New ClsDALRIVIOUtilities
-                SendEmail.SendErrorEmail("Error Adding New Vehicle: " & VehicleValue, "N/A", My.Settings.MyEmailAddress, "N/A", ex.Message)
+                SendEmail.SendErrorEmail("Error Updating Vehicle: " & VehicleValue, "N/A", My.Settings.MyEmailAddress, "N/A", ex.Message)
+                Exit Sub
             End Try
 
         Else
 
         End If
 
-        ' This is also reached after a failed insert or update, and when ViewMode is neither "Add"
-        ' nor "Edit". So OK does not prove a row was written. Setting DialogResult closes the
-        ' modal form.
+        ' A failed insert or update has left above, keeping the dialog open. This is also reached when
+        ' ViewMode is neither "Add" nor "Edit". Setting DialogResult closes the modal form.
         Me.DialogResult = DialogResult.OK
     End Sub
 

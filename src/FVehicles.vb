@@ -280,7 +280,9 @@ Public Class FVehicles
                 pDataTable.Columns.Add("Name", GetType(String))
                 pDataTable.Columns.Add("Value", GetType(Object))
 
-                Select Case IsCurrent
+                ' Compared as a number (True is -1): as a Boolean, Case 2 would match True and send
+                ' no filter, listing inactive vehicles under "ACTIVE (YES)".
+                Select Case CInt(IsCurrent)
                     Case 2
                     Case Else
                         pDataTable.Rows.Add("@IsCurrent", IsCurrent)
