@@ -81,6 +81,7 @@ Public Class FDirectoryEntry
             Catch ex As Exception
 
                 MessageBox.Show(ex.ToString)
+                Return
 
             End Try
 
@@ -123,6 +124,7 @@ Public Class FDirectoryEntry
             Catch ex As Exception
 
                 MessageBox.Show(ex.ToString)
+                Return
 
             End Try
 
@@ -220,6 +222,7 @@ Public Class FDirectoryEntry
         ' Setting the check raises CheckedChanged, which sets the read-only state of the customer
         ' fields before they are filled.
         ceCustomer.Checked = dt.Rows(0)("IsCustomer")
+        ceIsCustomerFavorite.Checked = dt.Rows(0)("IsCustomerFavorite")
 
         txtAccountNo.Text = dt.Rows(0)("AccountNo")
         txtCustomerNotes.Text = dt.Rows(0)("CustomerNotes")

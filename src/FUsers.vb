@@ -246,7 +246,7 @@ Public Class FUsers
                 Dim dt As New DataTable()
                 dt.Columns.Add("Name", GetType(System.String))
                 dt.Columns.Add("Value", GetType(System.Object))
-                Select Case bIsActive
+                Select Case CInt(bIsActive)
                     Case 2
                     Case Else
                         dt.Rows.Add("@IsActive", bIsActive)

@@ -30,7 +30,8 @@ Public Module Ui
     ''' Returns the texts of the message boxes seen ("caption: message").</summary>
     Public Function Answering(action As Action, ParamArray answers() As Object) As List(Of String)
         Dim seen As New List(Of String)
-        Dim handled As New HashSet(Of Form)
+        ' Dialogs already open belong to an outer Answering (whose timer does not tick while its answer runs).
+        Dim handled As New HashSet(Of Form)(Application.OpenForms.Cast(Of Form)().Where(Function(f) f.Modal))
         Dim nextAnswer = 0
         Using timer As New Timer With {.Interval = 200}
             AddHandler timer.Tick,

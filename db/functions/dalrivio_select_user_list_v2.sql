@@ -1,0 +1,13 @@
+-- DALRIVIO_Select_User_List_V2 [@IsActive] (FUsers): every user, or those whose active flag
+-- (EntryCurrent) equals @IsActive, by key. Conventions: db/schema.sql.
+DROP FUNCTION IF EXISTS dalrivio_select_user_list_v2 CASCADE;
+CREATE FUNCTION dalrivio_select_user_list_v2(isactive boolean DEFAULT NULL)
+RETURNS TABLE ("UserKey" integer, "FirstName" text, "Surname" text, "Email" text, "Mobile" text,
+               "Comment" text, "EntryCreatedOn" timestamp, "EntryCurrent" boolean)
+LANGUAGE sql STABLE AS $$
+    SELECT u.user_key, u.first_name, u.surname, u.email, u.mobile, u.comment, u.entry_created_on,
+           u.entry_current
+    FROM users u
+    WHERE isactive IS NULL OR u.entry_current = isactive
+    ORDER BY u.user_key;
+$$;
