@@ -332,6 +332,15 @@ Namespace DevExpress.XtraEditors
             TextAlign = LabelControl.AlignOf(h, VertAlignment.Center)
         End Sub
 
+        ''' <summary>A button in a dark skin of its own gets the skin's dark face and light text (the designers
+        ''' choose their text colours for it).</summary>
+        Protected Overrides Sub OnHandleCreated(e As EventArgs)
+            MyBase.OnHandleCreated(e)
+            If LookAndFeel.UseDefaultLookAndFeel OrElse Not LookAndFeel.SkinName.Contains("Dark") Then Return
+            If Appearance.BackColor.IsEmpty Then BackColor = Color.FromArgb(45, 45, 48)
+            If Appearance.ForeColor.IsEmpty Then ForeColor = Color.Gainsboro
+        End Sub
+
         Friend Sub ApplyImage()
             If ImageOptions Is Nothing Then Return
             Image = ImageOptions.Current()

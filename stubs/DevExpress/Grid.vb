@@ -57,6 +57,13 @@ Namespace DevExpress.XtraGrid
             ' Each grid keeps its own binding context, so two grids on one table keep their own positions.
             BindingContext = New BindingContext()
             AddHandler DataError, Sub(s, e) e.ThrowException = False
+            ' Mono cannot format a NULL (DBNull) image: such a cell shows no image.
+            AddHandler CellFormatting, Sub(s, e)
+                                           If TypeOf e.Value Is DBNull AndAlso e.ColumnIndex >= 0 AndAlso TypeOf Columns(e.ColumnIndex) Is DataGridViewImageColumn Then
+                                               e.Value = Nothing
+                                               e.FormattingApplied = True
+                                           End If
+                                       End Sub
         End Sub
 
         Public Property MainView As BaseView
