@@ -48,6 +48,7 @@ Public Class FDirectory
             Dim strDirectoryLayoutFile As String
 
             strDirectoryLayoutFile = My.Computer.FileSystem.SpecialDirectories.MyDocuments & "\DALRIVIO\Directorygridlayout.xml"
+            System.IO.Directory.CreateDirectory(My.Computer.FileSystem.SpecialDirectories.MyDocuments & "\DALRIVIO")
             GridView1.SaveLayoutToXml(strDirectoryLayoutFile)
             MessageBox.Show("Column Details Saved!", "Info", MessageBoxButtons.OK, MessageBoxIcon.Information)
         Catch ex As Exception

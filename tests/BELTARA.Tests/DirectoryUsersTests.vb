@@ -94,8 +94,7 @@ Public Class DirectoryUsersTests
         CollectionAssert.Contains(Column(directory.GridView1, "Name"), "NORTHWIND HAULAGE LIMITED")
 
         Dim layout = IO.Path.Combine(My.Computer.FileSystem.SpecialDirectories.MyDocuments, "DALRIVIO", "Directorygridlayout.xml")
-        IO.Directory.CreateDirectory(IO.Path.GetDirectoryName(layout))
-        IO.File.Delete(layout)
+        If IO.File.Exists(layout) Then IO.File.Delete(layout)
         CollectionAssert.AreEqual({"Info: Column Details Saved!"}, Ui.Answering(Sub() directory.btnSaveColumns.PerformClick(), DialogResult.OK))
         Assert.IsTrue(IO.File.Exists(layout))
         parent.Dispose()
