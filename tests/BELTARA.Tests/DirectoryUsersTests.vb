@@ -54,14 +54,25 @@ Public Class DirectoryUsersTests
         Return Enumerable.Range(0, view.RowCount).Select(Function(i) view.GetRowCellValue(i, field)).ToList()
     End Function
 
-    ' A user added with the procedure FUser calls.
-    Private Shared Function NewUser(surname As String) As Integer
+    ' Calls a procedure of these screens as the program does; returns its RETURN value.
+    Private Shared Function Procedure(name As String, ParamArray namesAndValues() As Object) As Integer
         Dim parameters As New DataTable
         parameters.Columns.Add("Name", GetType(String))
         parameters.Columns.Add("Value", GetType(Object))
-        parameters.Rows.Add("@FirstName", "TEST")
-        parameters.Rows.Add("@SurName", surname)
-        Return New clsDALRIVIOData().InsertData(Global.BELTARA.My.Settings.LiveConnectionString, "DALRIVIO_Insert_User", parameters)
+        For i = 0 To namesAndValues.Length - 1 Step 2
+            parameters.Rows.Add(namesAndValues(i), namesAndValues(i + 1))
+        Next
+        Return New clsDALRIVIOData().InsertData(Global.BELTARA.My.Settings.LiveConnectionString, name, parameters)
+    End Function
+
+    Private Shared Function NewUser(surname As String) As Integer
+        Return Procedure("DALRIVIO_Insert_User", "@FirstName", "TEST", "@SurName", surname)
+    End Function
+
+    ' A customer favourite in HULL.
+    Private Shared Function NewEntry(name As String) As Integer
+        Return Procedure("DALRIVIO_Insert_Directory", "@Name", name, "@AccountNo", "ACC1", "@Town", "HULL", "@CountryKey", 1,
+                         "@IsCustomer", True, "@IsCustomerFavorite", True)
     End Function
 
     <Test>
@@ -99,20 +110,6 @@ Public Class DirectoryUsersTests
         Assert.IsTrue(IO.File.Exists(layout))
         parent.Dispose()
     End Sub
-
-    ' An entry added with the procedure FDirectoryEntry calls: a customer favourite in HULL.
-    Private Shared Function NewEntry(name As String) As Integer
-        Dim parameters As New DataTable
-        parameters.Columns.Add("Name", GetType(String))
-        parameters.Columns.Add("Value", GetType(Object))
-        parameters.Rows.Add("@Name", name)
-        parameters.Rows.Add("@AccountNo", "ACC1")
-        parameters.Rows.Add("@Town", "HULL")
-        parameters.Rows.Add("@CountryKey", 1)
-        parameters.Rows.Add("@IsCustomer", True)
-        parameters.Rows.Add("@IsCustomerFavorite", True)
-        Return New clsDALRIVIOData().InsertData(Global.BELTARA.My.Settings.LiveConnectionString, "DALRIVIO_Insert_Directory", parameters)
-    End Function
 
     <Test>
     Public Sub DirectoryEditsAnEntryAndKeepsItsCustomerFavourite()
@@ -207,6 +204,7 @@ Public Class DirectoryUsersTests
     Public Sub UsersScreenFiltersUsersAndShowsGroupsAndMembers()
         ' J48: the active filter, "Member of" for the focused user and a clicked group's members.
         Ui.SignIn()
+        Procedure("DALRIVIO_Update_UserStatus", "@UserKey", NewUser("INACTIVE " & Unique()), "@IsActive", False)
         Dim parent As New FParent
         Dim users = Screen(Of FUsers)(parent, parent.btnUsers)
         CollectionAssert.AreEqual({True}, Column(users.GridView1, "EntryCurrent").Distinct())
