@@ -188,8 +188,7 @@ Public Class FTools
 
     Private Sub GetEventList()
 
-        ' The grid is cleared first. If no rows come back it stays empty, and the total box keeps
-        ' its old value.
+        ' The grid is cleared first. If no rows come back it stays empty and the total box shows 0.
         Me.GcEventList.DataSource = Nothing
 
         Dim dtRange As DateTime = DtFromDate.Value
@@ -212,8 +211,8 @@ Public Class FTools
         Dim DtXMailsDownloaded As DataTable = MyDALRIVIOData.SelectData(My.Settings.LiveConnectionString, "DALRIVIO_Select_Events_List", DTData)
 
 
+        Me.TxtTotalEventsShown.Text = DtXMailsDownloaded.Rows.Count
         If DtXMailsDownloaded.Rows.Count <> 0 Then
-            Me.TxtTotalEventsShown.Text = DtXMailsDownloaded.Rows.Count
             Me.GcEventList.DataSource = DtXMailsDownloaded
         Else
             MessageBox.Show("No Events Found For Your Date Seletion", "Info", MessageBoxButtons.OK, MessageBoxIcon.Information)

@@ -275,9 +275,10 @@ Public Class clsA2BXML
                 )
             )
 
-            ' Save does not create folders, so a missing XMLDocuments directory ends in the catch
-            ' block and False. A file with the same name is overwritten, so a second document for
-            ' the same reference replaces the first.
+            ' Save does not create folders, so the XMLDocuments directory is made first. A file with
+            ' the same name is overwritten, so a second document for the same reference replaces the
+            ' first.
+            Directory.CreateDirectory(LocalXMLDocumentDirectory)
             bodyElement.Save(LocalXMLDocumentDirectory + Filename)
             Return True
         Catch ex As Exception
