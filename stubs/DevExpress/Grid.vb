@@ -897,7 +897,7 @@ Namespace DevExpress.XtraGrid.Views.Grid
                                  DataGridViewTriState.True, DataGridViewTriState.False)
             Grid.ColumnHeadersHeightSizeMode = If(header.WrapMode = DataGridViewTriState.True, DataGridViewColumnHeadersHeightSizeMode.AutoSize, DataGridViewColumnHeadersHeightSizeMode.EnableResizing)
             Dim cells = Grid.DefaultCellStyle
-            If Appearance.Row.Font IsNot Nothing Then cells.Font = Appearance.Row.Font
+            If Appearance.Row.Font IsNot Nothing Then cells.Font = Appearance.Row.Font : Grid.RowTemplate.Height = Math.Max(Grid.RowTemplate.Height, cells.Font.Height + 8)
             If Not Appearance.Row.ForeColor.IsEmpty Then cells.ForeColor = Appearance.Row.ForeColor
             If Not Appearance.FocusedRow.BackColor.IsEmpty Then cells.SelectionBackColor = Appearance.FocusedRow.BackColor
             If Not Appearance.FocusedRow.ForeColor.IsEmpty Then cells.SelectionForeColor = Appearance.FocusedRow.ForeColor
