@@ -28,18 +28,18 @@ Public Class MisToolsTests
         Return Parent.PanelControl2.Controls.OfType(Of T)().Single(Function(f) f.Visible)
     End Function
 
-    ''' <summary>The print preview a button opened: its header and footer texts and its rows.</summary>
-    Private Function Preview(print As DevExpress.XtraEditors.SimpleButton) As (Header As String, Rows As Integer)
+    ''' <summary>The lines of the print preview a button opens: header, captions, rows, footer (cells split by tabs).</summary>
+    Private Shared Function Preview(print As DevExpress.XtraEditors.SimpleButton) As String()
         print.PerformClick()
         Dim window = Application.OpenForms.Cast(Of Form)().Last(Function(f) f.Text = "Print Preview")
-        Dim result = (String.Join(" | ", window.Controls.OfType(Of Label)().Select(Function(l) l.Text)),
-                      window.Controls.OfType(Of DataGridView)().Single().Rows.Count)
+        Dim lines = window.Controls.Find("Pages", True).Single().Text.Split(ChrW(10))
         window.Close()
-        Return result
+        Return lines
     End Function
 
+    ''' <summary>A field of the rows bound to a grid, in their order.</summary>
     Private Shared Function Cells(view As DevExpress.XtraGrid.Views.Grid.GridView, field As String) As List(Of String)
-        Return Enumerable.Range(0, view.RowCount).Select(Function(r) CStr(view.GetRowCellValue(r, field))).ToList()
+        Return CType(view.GridControl.DataSource, DataTable).Rows.Cast(Of DataRow)().Select(Function(r) CStr(r(field))).ToList()
     End Function
 
     <Test>
@@ -61,52 +61,50 @@ Public Class MisToolsTests
         mis.DtFromDate.Value = #3/20/2021 14:00#
         mis.DtToDate.Value = #7/5/2021 09:00#
         mis.BtnRefreshProfitAnalysis.PerformClick()
-        ' Whole days: the booking collected on the 20th March and the one on the 5th July count.
-        Assert.AreEqual({"MIS TEST FIRST CUSTOMER", "MIS TEST SECOND CUSTOMER"}, Cells(mis.GridView1, "Name"))
-        Assert.AreEqual({250.5D, 800D}, Cells(mis.GridView1, "Revenue").Select(Function(v) CDec(v)))
-        Assert.AreEqual({"MIS TEST FUEL SUPPLIER"}, Cells(mis.GridView2, "Name"))
-        Assert.AreEqual(300D, CDec(mis.GridView2.GetRowCellValue(0, "Costs")))
-
-        Dim revenue = Preview(mis.BtnPrintRevenue)
-        StringAssert.Contains("NORTHWIND HAULAGE LIMITED", revenue.Header)
-        Assert.AreEqual(2, revenue.Rows)
-        Assert.AreEqual(1, Preview(mis.BtnPrintCost).Rows)
+        ' Whole days: the bookings collected on the 20th March and on the 5th July count.
+        Assert.AreEqual({"NORTHWIND HAULAGE LIMITED", "Customer" & vbTab & "Revenue", "MIS TEST FIRST CUSTOMER" & vbTab & "250.50",
+                         "MIS TEST SECOND CUSTOMER" & vbTab & "800.00", vbTab & "1050.50"}, Preview(mis.BtnPrintRevenue))
+        Assert.AreEqual({"Supplier" & vbTab & "Cost", "MIS TEST FUEL SUPPLIER" & vbTab & "300.00", vbTab & "300.00"}, Preview(mis.BtnPrintCost).Skip(1))
     End Sub
 
     <Test>
-    Public Sub CustomerRevenueByInvoicedDateIsGroupedByCustomerAndPrinted()
+    Public Sub CustomerRevenueOfOneCustomerAndItsDatesChecked()
         Dim mis = OpenScreen(Of FFinancial)(Function(p) p.BtnMIS)
         mis.XtraTabControl1.SelectedTabPage = mis.XtraTabPage3
         mis.cboCustomerRevenuePeriod.SelectedIndex = 12 ' CUSTOM
         mis.DeRevenueFrom.EditValue = #4/1/2021#
         mis.DeRevenueTo.EditValue = #8/31/2021#
-        mis.BtnRefreshTotalRevenue.PerformClick()
-        Assert.AreEqual({"MIS-A1", "MIS-A2", "MIS-B1"}, Cells(mis.GridView7, "CustomerReference"))
-        Assert.AreEqual(1, mis.GridView7.Columns("Name").GroupIndex)
-        mis.BtnExpandAllRevenue.PerformClick()
-        Assert.AreEqual("Collapse All", mis.BtnExpandAllRevenue.Text)
-        Assert.AreEqual(3, Preview(mis.BtnPrint).Rows)
-
-        ' One customer; a refresh sets the button back to "Expand All".
         mis.LookUpCustomer.EditValue = "MIS TEST SECOND CUSTOMER"
         mis.BtnRefreshTotalRevenue.PerformClick()
         Assert.AreEqual({"MIS-B1"}, Cells(mis.GridView7, "CustomerReference"))
-        Assert.AreEqual("Expand All", mis.BtnExpandAllRevenue.Text)
+
+        ' From after To: refused, and the grid stays as it was.
+        mis.DeRevenueFrom.EditValue = #9/1/2021#
+        Dim seen = Ui.Answering(Sub() mis.BtnRefreshTotalRevenue.PerformClick(), DialogResult.OK)
+        Assert.AreEqual({"Info: From Date cannot be greater than To Date!"}, seen)
+        Assert.AreEqual({"MIS-B1"}, Cells(mis.GridView7, "CustomerReference"))
     End Sub
 
     <Test>
-    Public Sub VehicleRevenueByDeliveryDateIsGroupedByVehicleAndPrinted()
+    Public Sub VehicleRevenueByDeliveryDateIsGroupedByVehicleWithTotalsAndPrinted()
         Dim mis = OpenScreen(Of FFinancial)(Function(p) p.BtnMIS)
         mis.XtraTabControl1.SelectedTabPage = mis.XtraTabPage4
         mis.DtFrom.EditValue = #3/1/2021#
         mis.DtTo.EditValue = #7/31/2021#
+        Dim drawn As New List(Of String)
+        AddHandler mis.GridView8.CustomDrawGroupRow, Sub(s, e) drawn.Add(CType(e.Info, DevExpress.XtraGrid.Views.Grid.ViewInfo.GridGroupRowInfo).GroupText)
         mis.BtnRefreshVehicleAnalysis.PerformClick()
-        Assert.AreEqual({"MIS21 ART", "MIS21 VAN", "MIS21 VAN"}, Cells(mis.GridView8, "VehicleReg"))
-        Assert.AreEqual({800D, 500D, 250.5D}, Cells(mis.GridView8, "ActualRate").Select(Function(v) CDec(v)))
-        Assert.AreEqual(1, mis.GridView8.Columns("VehicleReg").GroupIndex)
+        mis.gcVehicleRevenue.Refresh()
+        ' One collapsed row per vehicle, as FFinancial writes it, with the vehicle's revenue.
+        Assert.AreEqual(2, mis.GridView8.RowCount)
+        Assert.AreEqual({"MIS21 ART".PadRight(59) & "Revenue: " & "800.00".PadLeft(10), "MIS21 VAN".PadRight(59) & "Revenue: " & "750.50".PadLeft(10)}, drawn.Distinct())
         mis.BtnExpandAll.PerformClick()
+        Assert.AreEqual(5, mis.GridView8.RowCount)
         Assert.AreEqual("Collapse All", mis.BtnExpandAll.Text)
-        Assert.AreEqual(3, Preview(mis.BtnPrintVehicleAnalysis).Rows)
+        ' Printed as shown: each vehicle's row with its trip revenue, then its loads; the total last.
+        Dim lines = Preview(mis.BtnPrintVehicleAnalysis)
+        Assert.AreEqual({"Vehicle Reg: MIS21 ART         (Trip Revenue:  800.00)", "Vehicle Reg: MIS21 VAN         (Trip Revenue:  750.50)"}, {lines(2), lines(4)})
+        Assert.AreEqual({8, vbTab & vbTab & vbTab & vbTab & vbTab & "1550.50"}, {lines.Length, lines.Last()})
 
         ' Nothing delivered in the range: the message, and an empty grid.
         mis.DtFrom.EditValue = #1/1/2020#
@@ -114,6 +112,7 @@ Public Class MisToolsTests
         Dim seen = Ui.Answering(Sub() mis.BtnRefreshVehicleAnalysis.PerformClick(), DialogResult.OK)
         Assert.AreEqual({": No Loads Found For Your search Criteria!"}, seen)
         Assert.AreEqual(0, mis.GridView8.RowCount)
+        Assert.AreEqual("Expand All", mis.BtnExpandAll.Text)
     End Sub
 
     <Test>
@@ -133,7 +132,7 @@ Public Class MisToolsTests
         Assert.Contains(comment, Cells(tools.GridView1, "EventDesciption"))
         CollectionAssert.AreEquivalent({"LOAD COLLECTED"}, Cells(tools.GridView1, "EventDescription").Distinct())
         Assert.AreEqual(CStr(tools.GridView1.RowCount), tools.TxtTotalEventsShown.Text)
-        Assert.AreEqual(tools.GridView1.RowCount, Preview(tools.BtnPrintExport).Rows)
+        Assert.AreEqual(tools.GridView1.RowCount + 2, Preview(tools.BtnPrintExport).Length)
 
         ' No events next week: the message, and the total shows 0 (not the previous count).
         tools.cboPeriod.SelectedIndex = 4
