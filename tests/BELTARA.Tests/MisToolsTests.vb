@@ -68,7 +68,7 @@ Public Class MisToolsTests
     End Sub
 
     <Test>
-    Public Sub CustomerRevenueOfOneCustomerAndItsDatesChecked()
+    Public Sub CustomerRevenueForOneCustomerAndFromAfterToRefused()
         Dim mis = OpenScreen(Of FFinancial)(Function(p) p.BtnMIS)
         mis.XtraTabControl1.SelectedTabPage = mis.XtraTabPage3
         mis.cboCustomerRevenuePeriod.SelectedIndex = 12 ' CUSTOM
