@@ -58,6 +58,13 @@ Namespace DevExpress.XtraGrid
             ' Each grid keeps its own binding context, so two grids on one table keep their own positions.
             BindingContext = New BindingContext()
             AddHandler DataError, Sub(s, e) e.ThrowException = False
+            ' Mono cannot format a NULL (DBNull) image: such a cell shows no image.
+            AddHandler CellFormatting, Sub(s, e)
+                                           If TypeOf e.Value Is DBNull AndAlso e.ColumnIndex >= 0 AndAlso TypeOf Columns(e.ColumnIndex) Is DataGridViewImageColumn Then
+                                               e.Value = Nothing
+                                               e.FormattingApplied = True
+                                           End If
+                                       End Sub
         End Sub
 
         Public Property MainView As BaseView
@@ -897,7 +904,7 @@ Namespace DevExpress.XtraGrid.Views.Grid
                                  DataGridViewTriState.True, DataGridViewTriState.False)
             Grid.ColumnHeadersHeightSizeMode = If(header.WrapMode = DataGridViewTriState.True, DataGridViewColumnHeadersHeightSizeMode.AutoSize, DataGridViewColumnHeadersHeightSizeMode.EnableResizing)
             Dim cells = Grid.DefaultCellStyle
-            If Appearance.Row.Font IsNot Nothing Then cells.Font = Appearance.Row.Font
+            If Appearance.Row.Font IsNot Nothing Then cells.Font = Appearance.Row.Font : Grid.RowTemplate.Height = Math.Max(Grid.RowTemplate.Height, cells.Font.Height + 8)
             If Not Appearance.Row.ForeColor.IsEmpty Then cells.ForeColor = Appearance.Row.ForeColor
             If Not Appearance.FocusedRow.BackColor.IsEmpty Then cells.SelectionBackColor = Appearance.FocusedRow.BackColor
             If Not Appearance.FocusedRow.ForeColor.IsEmpty Then cells.SelectionForeColor = Appearance.FocusedRow.ForeColor
