@@ -388,6 +388,8 @@ Public Class ShellTests
         Assert.AreEqual({"Info: " & unassigned & " has not been assigned to a trip - its status will not be changed", "Info: 1 load/s delivered"}, seen)
         Assert.AreEqual({unassigned}, listedAfter.ToArray())
         Assert.AreEqual({1, 4}, {LoadStatus(unassigned), LoadStatus(assigned)})
+        Dim events = New clsDALRIVIOData().SelectData(Global.BELTARA.My.Settings.LiveConnectionString, "DALRIVIO_Select_Events_List", Parameters("@EventType", 10, "@BookingKey", 800008))
+        Assert.AreEqual(1, events.Select("EventDesciption = 'Load " & assigned & " marked as delivered' AND EventBy = 'test.admin@tests.example'").Length)
 
         SetStatus(unassigned, 2)
         seen = ViewUndelivered(parent, day, markAll, DialogResult.OK)
