@@ -83,6 +83,17 @@ Namespace DevExpress.XtraGrid
             End Get
         End Property
 
+        ''' <summary>The bound data; a table gets the view's expression columns before the grid binds it.</summary>
+        Public Shadows Property DataSource As Object
+            Get
+                Return MyBase.DataSource
+            End Get
+            Set(value As Object)
+                TryCast(_mainView, GridView)?.AddExpressionColumns(TryCast(value, DataTable))
+                MyBase.DataSource = value
+            End Set
+        End Property
+
         Protected Overrides Sub OnDataSourceChanged(e As EventArgs)
             TryCast(_mainView, GridView)?.SyncColumns()
             MyBase.OnDataSourceChanged(e)
@@ -727,7 +738,7 @@ Namespace DevExpress.XtraGrid.Views.Grid
                         _map(gc) = dgc
                         Grid.Columns.Add(dgc)
                     End If
-                    Dim unbound = gc.UnboundType <> UnboundColumnType.Bound OrElse String.IsNullOrEmpty(gc.FieldName)
+                    Dim unbound = (gc.UnboundType <> UnboundColumnType.Bound AndAlso (dataColumn Is Nothing OrElse dataColumn.Expression = "")) OrElse String.IsNullOrEmpty(gc.FieldName)
                     dgc.Name = If(gc.Name <> "", gc.Name, gc.FieldName)
                     If dgc.DataPropertyName <> If(unbound, "", gc.FieldName) Then dgc.DataPropertyName = If(unbound, "", gc.FieldName)
                     dgc.HeaderText = If(gc.Caption <> "", gc.Caption, gc.FieldName)
@@ -773,6 +784,29 @@ Namespace DevExpress.XtraGrid.Views.Grid
             Finally
                 _syncing = False
             End Try
+        End Sub
+
+        ''' <summary>An unbound column's expression ("[Revenue] + [Cost]") is computed by a column added to the
+        ''' table about to be bound, whose expression syntax reads such a sum alike; an expression it can't read
+        ''' stays blank.</summary>
+        Friend Sub AddExpressionColumns(table As DataTable)
+            If table Is Nothing Then Return
+            For Each gc In Columns
+                If gc.UnboundType = UnboundColumnType.Bound OrElse gc.UnboundExpression = "" OrElse String.IsNullOrEmpty(gc.FieldName) OrElse table.Columns.Contains(gc.FieldName) Then Continue For
+                Dim type As Type = GetType(Object)
+                Select Case gc.UnboundType
+                    Case UnboundColumnType.Integer : type = GetType(Integer)
+                    Case UnboundColumnType.Decimal : type = GetType(Decimal)
+                    Case UnboundColumnType.DateTime : type = GetType(DateTime)
+                    Case UnboundColumnType.String : type = GetType(String)
+                    Case UnboundColumnType.Boolean : type = GetType(Boolean)
+                End Select
+                Try
+                    table.Columns.Add(gc.FieldName, type, gc.UnboundExpression)
+                    If _map.ContainsKey(gc) Then _map(gc).DataPropertyName = gc.FieldName
+                Catch ex As Exception
+                End Try
+            Next
         End Sub
 
         Private Shared Function ToCellAlignment(h As HorzAlignment) As DataGridViewContentAlignment
