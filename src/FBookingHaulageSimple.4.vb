@@ -57,6 +57,7 @@ Partial Public Class FBookingHaulageSimple
                 ' the item and load keys back from TxtItemKey and TxtLoadKey.
                 BookingType = 2
                 Me.Text = "Booking (" & BookingKey & ")"
+                TxtBookingCreatedOn.Text = Now
 
 
                 'Insert a booking item
@@ -150,6 +151,7 @@ Partial Public Class FBookingHaulageSimple
 
                 Dim MyData5 As New clsDALRIVIOData
                 Dim Updated2 As Integer = MyData5.UpdateData(My.Settings.LiveConnectionString, "DALRIVIO_Update_Booking_Status", UpdateParams)
+                BookingStatus = 2
 
 
                 'ADD COST AND REVENUE IF BILLING RATE IS NOT ZERO

@@ -93,7 +93,7 @@ Partial Public Class FBookingHaulageSimple
             ' event is written.
             Dim RowsAffected As Integer = LoadInsert.UpdateData(My.Settings.LiveConnectionString, "DALRIVIO_Update_Load_Status", LoadParameters)
 
-            TxtLoadStatus.Text = 1
+            TxtLoadStatus.Text = 4
 
             PeLoadStatus.Image = ImageCollection1.Images("icon_trips_green.png")
 
@@ -288,7 +288,7 @@ Partial Public Class FBookingHaulageSimple
             txtDeliverCountry.EditValue = BookingDt.Rows(0)("DeliverCountry")
             txtDeliverContact.Text = "N/A"
             txtDeliverReference.Text = BookingDt.Rows(0)("DeliverReference")
-            Dim DeliverDate As Date = BookingDt.Rows(0)("CollectDate")
+            Dim DeliverDate As Date = BookingDt.Rows(0)("DeliverDate")
             DeRequestedDeliverDate.EditValue = DeliverDate
             TxtDestination.Text = BookingDt.Rows(0)("DestinationCustomsCode")
 

@@ -272,10 +272,7 @@ Partial Public Class FBookingHaulageSimple
             Dim DT As DataTable
 
             DT = AccessDB.SelectData(My.Settings.LiveConnectionString, "DALRIVIO_Select_BookingCostRevenue", ParamList)
-            ' The grid is rebound only when rows come back.
-            If DT.Rows.Count <> 0 Then
-                gcFinance.DataSource = DT
-            End If
+            gcFinance.DataSource = DT
             ' The running profit/loss total is reset each time the lines are reloaded.
             TotalPL = 0
         Catch ex As Exception
@@ -522,6 +519,7 @@ Partial Public Class FBookingHaulageSimple
         ' UpdateBookingStatus shows its own errors and returns normally, so the form still unlocks
         ' and the event is still logged after a failed update.
         UpdateBookingStatus(BookingKey, 3)
+        BookingStatus = 3
         LockBooking(False)
 
         'log event
