@@ -1,11 +1,11 @@
 -- DALRIVIO_Select_Booking_List [@CustomerKey] [@FromDate] [@ToDate] [@BookingKey]: the current
 -- bookings booked (entry_created_on) on or after FromDate and before ToDate (FBookings sends the To
--- date plus one day), for one customer or all; or the one booking with that key (FBookings' find,
--- the booking forms). Revenue and Cost (negative) come from the booking's current cost/revenue
--- lines (FBookings' grid adds them up as its P/L); PackageQuantity, Weight, DeckMetres and Volume
--- are the sums of its current items. Texts are never NULL, since the booking forms put them
--- straight into .Text. The row type is also what _FromCustomerRef and _IncompleteBookings answer.
--- Conventions: db/schema.sql.
+-- date plus one day), for one customer or all, newest first; or the one booking with that key
+-- (FBookings' find, the booking forms). Revenue and Cost (negative) come from the booking's current
+-- cost/revenue lines (FBookings' grid adds them up as its P/L); PackageQuantity, Weight, DeckMetres
+-- and Volume are the sums of its current items. Texts are never NULL, since the booking forms put
+-- them straight into .Text. The row type is also what _FromCustomerRef and _IncompleteBookings
+-- answer. Conventions: db/schema.sql.
 DROP FUNCTION IF EXISTS dalrivio_select_booking_list CASCADE;
 DROP TYPE IF EXISTS dalrivio_select_booking_list_row CASCADE;
 CREATE TYPE dalrivio_select_booking_list_row AS (
@@ -61,5 +61,5 @@ LANGUAGE sql STABLE AS $$
       AND (dalrivio_select_booking_list.customerkey IS NULL OR b.customer_key = dalrivio_select_booking_list.customerkey)
       AND (dalrivio_select_booking_list.fromdate IS NULL OR b.entry_created_on >= dalrivio_select_booking_list.fromdate)
       AND (dalrivio_select_booking_list.todate IS NULL OR b.entry_created_on < dalrivio_select_booking_list.todate)
-    ORDER BY b.booking_key;
+    ORDER BY b.booking_key DESC;
 $$;

@@ -6,5 +6,6 @@ CREATE FUNCTION dalrivio_select_booking_list_fromcustomerref(customerreference t
 RETURNS SETOF dalrivio_select_booking_list_row
 LANGUAGE sql STABLE AS $$
     SELECT * FROM dalrivio_select_booking_list() b
-    WHERE upper(trim(b."CustomerReference")) = upper(trim(dalrivio_select_booking_list_fromcustomerref.customerreference));
+    WHERE upper(trim(b."CustomerReference")) = upper(trim(dalrivio_select_booking_list_fromcustomerref.customerreference))
+    ORDER BY b."BookingKey" DESC;
 $$;

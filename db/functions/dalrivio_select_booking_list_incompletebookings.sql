@@ -4,5 +4,6 @@ DROP FUNCTION IF EXISTS dalrivio_select_booking_list_incompletebookings CASCADE;
 CREATE FUNCTION dalrivio_select_booking_list_incompletebookings()
 RETURNS SETOF dalrivio_select_booking_list_row
 LANGUAGE sql STABLE AS $$
-    SELECT * FROM dalrivio_select_booking_list() b WHERE b."StatusKey" < 4;
+    SELECT * FROM dalrivio_select_booking_list() b WHERE b."StatusKey" < 4
+    ORDER BY b."BookingKey" DESC;
 $$;
