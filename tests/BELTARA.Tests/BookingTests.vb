@@ -21,6 +21,7 @@ Public Class BookingTests
                              entry.txtAddress1.EditValue = "1 DOCK ROAD"
                              entry.txtTown.EditValue = "GRIMSBY"
                              entry.txtPostCode.EditValue = "DN31 1AA"
+                             entry.LookUpCountry.EditValue = "UNITED KINGDOM"
                              entry.ceCustomer.Checked = True
                              entry.ceSupplier.Checked = True
                              entry.btnSave.PerformClick()
@@ -201,8 +202,9 @@ Public Class BookingTests
         NewBooking(bookings, "PRINT" & Tag)
         bookings.BtnPrintGrid.PerformClick()
         Dim preview = Application.OpenForms.Cast(Of Form)().Last(Function(f) f.Text = "Print Preview")
-        Assert.That(preview.Controls.OfType(Of Label)().Select(Function(l) l.Text), Has.Member("NORTHWIND HAULAGE LIMITED"))
-        Assert.That(preview.Controls.OfType(Of DataGridView)().Single().Columns.Cast(Of DataGridViewColumn)().Select(Function(c) c.HeaderText), Has.No.Member("Weight"))
+        Dim lines = preview.Controls.Find("Pages", True).Single().Text.Split(ChrW(10))
+        Assert.AreEqual("NORTHWIND HAULAGE LIMITED", lines(0))
+        Assert.That(lines(1).Split(ChrW(9)), Has.Member("Cus Ref").And.No.Member("Weight"))
         preview.Close()
     End Sub
 
@@ -243,7 +245,7 @@ Public Class BookingTests
         Assert.AreEqual(1200, Query("DALRIVIO_Select_BookingItem_List", "@BookingKey", key).Rows(0)("Weight"))
         Assert.AreEqual(1, Query("DALRIVIO_Select_Loads", "@BookingKey", key).Rows(0)("LoadStatus"))
         Assert.AreEqual("Booking Created", Query("DALRIVIO_Select_Events_List", "@BookingKey", key).Rows(0)("EventDesciption"))
-        Assert.AreEqual(key, bookings.GridView1.GetRowCellValue(bookings.GridView1.RowCount - 1, "BookingKey"))
+        Assert.AreEqual(key, bookings.GridView1.GetRowCellValue(0, "BookingKey"))
     End Sub
 
     <Test>
@@ -268,6 +270,21 @@ Public Class BookingTests
         Assert.That(seen, Has.Member("Info: Booking Updated!"))
         Assert.AreEqual("CHANGED" & Tag, Query("DALRIVIO_Select_Booking_List", "@BookingKey", key).Rows(0)("CustomerReference"))
         Assert.AreEqual("MACHINE PARTS" & vbNewLine & "NON-STACKABLE", Query("DALRIVIO_Select_BookingItem_List", "@BookingKey", key).Rows(0)("GoodsDescription"))
+    End Sub
+
+    <Test>
+    Public Sub TheViewerSettingChoosesTheComplexForm()
+        Dim bookings = OpenBookings()
+        Dim key = NewBooking(bookings, "COMPLEX" & Tag)
+        Global.BELTARA.My.Settings.DefaultBookingViewer = "COMPLEX (Multiple Items)"
+        Focus(bookings, key)
+        Dim shown As New List(Of Object)
+        Dim seen = Ui.Answering(Sub() bookings.mnuViewBooking.PerformClick(),
+                                Later(Of FBookingHaulage)(Sub(f)
+                                                              shown.AddRange({f.Text, f.txtCustomerReference.Text, f.GridView1.RowCount, f.GridView2.RowCount, f.GridView3.RowCount})
+                                                              f.Close()
+                                                          End Sub))
+        Assert.AreEqual({"Booking (" & key & ")", "COMPLEX" & Tag, 1, 1, 1}, shown, String.Join("; ", seen))
     End Sub
 
     <Test>
