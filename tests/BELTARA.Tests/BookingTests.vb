@@ -60,8 +60,9 @@ Public Class BookingTests
     End Function
 
     ' Fills the simple form as a user does for a new booking.
-    Private Shared Sub Fill(form As FBookingHaulageSimple, reference As String, rate As String)
+    Private Shared Sub Fill(form As FBookingHaulageSimple, reference As String, rate As String, Optional hazardous As Boolean = False)
         form.LookUpCustomer.EditValue = Customer
+        form.ceHazardous.Checked = hazardous
         form.txtCustomerReference.Text = reference
         form.txtCollectName.Text = "NORTH QUAY"
         form.txtCollectAddress1.Text = "2 QUAY STREET"
@@ -82,18 +83,17 @@ Public Class BookingTests
         form.TxtRate.Text = rate
     End Sub
 
-    ' A new booking entered with "Add Booking"; returns its key and the messages seen.
-    Private Shared Function NewBooking(bookings As FBookings, reference As String, Optional rate As String = "250", Optional seen As List(Of String) = Nothing) As Integer
+    ' A new booking entered with "Add Booking"; returns its key.
+    Private Shared Function NewBooking(bookings As FBookings, reference As String, Optional hazardous As Boolean = False) As Integer
         Dim key = 0
-        Dim messages = Ui.Answering(Sub() bookings.btnAddbooking.PerformClick(),
-                                    Later(Of FBookingHaulageSimple)(Sub(f)
-                                                                        Fill(f, reference, rate)
-                                                                        f.btnSaveBooking.PerformClick()
-                                                                        key = f.BookingKey
-                                                                        f.Close()
-                                                                    End Sub),
-                                    DialogResult.OK)
-        If seen IsNot Nothing Then seen.AddRange(messages)
+        Ui.Answering(Sub() bookings.btnAddbooking.PerformClick(),
+                     Later(Of FBookingHaulageSimple)(Sub(f)
+                                                         Fill(f, reference, "250", hazardous)
+                                                         f.btnSaveBooking.PerformClick()
+                                                         key = f.BookingKey
+                                                         f.Close()
+                                                     End Sub),
+                     DialogResult.OK)
         Return key
     End Function
 
@@ -149,13 +149,14 @@ Public Class BookingTests
     <Test>
     Public Sub ListsBookingsByPeriodAndCustomer()
         Dim bookings = OpenBookings()
-        Dim key = NewBooking(bookings, "LIST" & Tag)
+        Dim key = NewBooking(bookings, "LIST" & Tag, hazardous:=True)
         bookings.LookUpCustomer.Text = Customer
         bookings.cboPeriod.Text = "THIS WEEK"
         bookings.btnRefreshList.PerformClick()
         Dim rows = Enumerable.Range(0, bookings.GridView1.RowCount).ToList()
         Assert.That(rows.Select(Function(r) bookings.GridView1.GetRowCellValue(r, "BookingKey")), Has.Member(key))
         Assert.That(rows.Select(Function(r) bookings.GridView1.GetRowCellValue(r, "CustomerName")), Has.All.EqualTo(Customer))
+        Assert.AreEqual(1, bookings.GridView1.GetRowCellValue(rows.First(Function(r) bookings.GridView1.GetRowCellValue(r, "BookingKey") = key), "Hazardous"))
         Assert.AreEqual("Total Bookings Showing = " & rows.Count, bookings.StatusLabel1.Text)
         bookings.cboPeriod.Text = "LAST WEEK"
         bookings.btnRefreshList.PerformClick()
