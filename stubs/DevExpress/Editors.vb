@@ -378,11 +378,13 @@ Namespace DevExpress.XtraEditors
         End Sub
 
         ' A maximized form shown inside the panel fills it, as under .NET (Mono leaves it at its own size).
+        ' It is not auto-sized then (under Mono an AutoSize form, FTrips, would grow back without end).
         Protected Overrides Sub OnLayout(levent As LayoutEventArgs)
             MyBase.OnLayout(levent)
             For Each c As Control In Controls
                 Dim f = TryCast(c, Form)
                 If f IsNot Nothing AndAlso Not f.TopLevel AndAlso f.WindowState = FormWindowState.Maximized AndAlso f.Bounds <> DisplayRectangle Then
+                    f.AutoSize = False
                     f.Bounds = DisplayRectangle
                 End If
             Next
