@@ -13,7 +13,7 @@ Partial Public Class FTrips
 
 #Region "Form Load"
 
-    Private Sub FTrips_Load(sender As Object, e As EventArgs)
+    Private Sub FTrips_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
         ' Each control gets the skin set on its own because the form, the vehicle tree and the
         ' loads grid keep their own look-and-feel settings.
@@ -59,6 +59,95 @@ Partial Public Class FTrips
 
         'change the dates associates with the new period selected
         UpdateDateRange()
+
+    End Sub
+
+    ''' <summary>
+    ''' Fills the customer lookup from the directory's customers, as FBookings does for the same
+    ''' control.
+    ''' </summary>
+    Private Sub SelectCustomerList()
+
+        Dim dtCustomerlist = New DataTable
+        dtCustomerlist.Columns.Add("Name", GetType(String))
+        dtCustomerlist.Columns.Add("Value", GetType(Object))
+        dtCustomerlist.Rows.Add("@IsCustomer", 1)
+        Dim scbData1 As New clsDALRIVIOData
+        Dim dtCustomers As DataTable
+        dtCustomers = scbData1.SelectData(My.Settings.LiveConnectionString, "DALRIVIO_Select_Directory_List", dtCustomerlist)
+
+        ' With no customers returned, the lookup keeps its previous data source.
+        If dtCustomers.Rows.Count <> 0 Then
+
+            LookUpCustomer.Properties.DataSource = dtCustomers
+            LookUpCustomer.Properties.DisplayMember = "Name"
+            LookUpCustomer.Properties.ValueMember = "DirectoryKey"
+
+        End If
+
+    End Sub
+
+    ''' <summary>
+    ''' Sets the From and To dates for the chosen period, by the index of the items added in Load;
+    ''' only CUSTOM lets the dates be edited. Weeks run Sunday to Saturday, as in FBookings.
+    ''' </summary>
+    Private Sub UpdateDateRange()
+
+        Dim ThisDOW As Integer = 1 - Weekday(Today, FirstDayOfWeek.Sunday)
+        Dim ThisMonth As Integer = Month(Today)
+        Dim ThisYear As Integer = Year(Today)
+
+        Select Case cboPeriod.SelectedIndex
+            Case 0 'TODAY ONLY
+                dtFromDate.Value = Today
+                dtToDate.Value = Today
+            Case 1 'TODAY & FORWARDS
+                dtFromDate.Value = Today
+                dtToDate.Value = DateAdd(DateInterval.Day, ThisDOW + 62, Today)
+            Case 2 'THIS WEEK
+                dtFromDate.Value = DateAdd(DateInterval.Day, ThisDOW, Today)
+                dtToDate.Value = DateAdd(DateInterval.Day, ThisDOW + 6, Today)
+            Case 3 'LAST WEEK
+                dtFromDate.Value = DateAdd(DateInterval.Day, ThisDOW - 7, Today)
+                dtToDate.Value = DateAdd(DateInterval.Day, ThisDOW - 1, Today)
+            Case 4 'NEXT WEEK
+                dtFromDate.Value = DateAdd(DateInterval.Day, ThisDOW + 7, Today)
+                dtToDate.Value = DateAdd(DateInterval.Day, ThisDOW + 13, Today)
+            Case 5 'THIS MONTH
+                ' Built day first, as FBookings does: right where dates are written day/month/year.
+                dtFromDate.Value = CDate("1/" & ThisMonth & "/" & ThisYear)
+                dtToDate.Value = CDate(Date.DaysInMonth(ThisYear, ThisMonth) & "/" & ThisMonth & "/" & ThisYear)
+            Case 6 'LAST MONTH
+                If ThisMonth = 1 Then ThisMonth = 13 : ThisYear = ThisYear - 1
+                dtFromDate.Value = CDate("1/" & ThisMonth - 1 & "/" & ThisYear)
+                dtToDate.Value = CDate(Date.DaysInMonth(ThisYear, ThisMonth - 1) & "/" & ThisMonth - 1 & "/" & ThisYear)
+            Case 7 'LAST WEEK & THIS WEEK
+                dtFromDate.Value = DateAdd(DateInterval.Day, ThisDOW - 7, Today)
+                dtToDate.Value = DateAdd(DateInterval.Day, ThisDOW + 6, Today)
+            Case 8 'THIS WEEK & NEXT WEEK
+                dtFromDate.Value = DateAdd(DateInterval.Day, ThisDOW, Today)
+                dtToDate.Value = DateAdd(DateInterval.Day, ThisDOW + 13, Today)
+            Case 9 'CUSTOM starts from this week
+                dtFromDate.Value = DateAdd(DateInterval.Day, ThisDOW, Today)
+                dtToDate.Value = DateAdd(DateInterval.Day, ThisDOW + 6, Today)
+        End Select
+
+        dtFromDate.Enabled = (cboPeriod.SelectedIndex = 9)
+        dtToDate.Enabled = (cboPeriod.SelectedIndex = 9)
+
+    End Sub
+
+    ''' <summary>
+    ''' Adds the tree's groups. Their texts are the ones the tree's double-click matches
+    ''' (FTrips.3.vb), so they must stay exactly as written here.
+    ''' </summary>
+    Private Sub CreateRootNodes(tl As DevExpress.XtraTreeList.TreeList)
+
+        tl.BeginUnboundLoad()
+        For Each RootText As String In New String() {"MY VEHICLES", "MY ARTICS", "MY RIGIDS", "MY VANS", "VIRTUAL VEHICLES", "SUB CONTRACTORS"}
+            tl.AppendNode(New Object() {RootText}, Nothing)
+        Next
+        tl.EndUnboundLoad()
 
     End Sub
 
