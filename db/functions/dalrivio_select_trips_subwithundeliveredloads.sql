@@ -1,6 +1,6 @@
 -- DALRIVIO_Select_Trips_SubWithUndeliveredLoads @TripStartDate @HaulierKey (FTrips' tree, a
 -- carrier): the carrier's trips that start on or after TripStartDate, and older ones that still
--- have loads not delivered (status below 4), with their loads counted.
+-- have loads not delivered (status below 4), newest first, with their loads counted.
 DROP FUNCTION IF EXISTS dalrivio_select_trips_subwithundeliveredloads CASCADE;
 CREATE FUNCTION dalrivio_select_trips_subwithundeliveredloads(tripstartdate timestamp, haulierkey integer)
 RETURNS TABLE ("TripKey" integer, "TripStartDate" date, "TotalLoads" integer, "LoadsUnDelivered" integer)
@@ -14,5 +14,5 @@ LANGUAGE sql STABLE AS $$
     GROUP BY t.trip_key
     HAVING t.trip_start_date >= dalrivio_select_trips_subwithundeliveredloads.tripstartdate::date
         OR count(l.load_key) FILTER (WHERE l.status_key < 4) > 0
-    ORDER BY t.trip_key;
+    ORDER BY t.trip_start_date DESC, t.trip_key DESC;
 $$;

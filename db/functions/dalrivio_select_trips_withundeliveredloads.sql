@@ -1,7 +1,7 @@
 -- DALRIVIO_Select_Trips_WithUndeliveredLoads @TripStartDate @VehicleKey (FTrips' tree, a vehicle):
 -- the vehicle's trips that start on or after TripStartDate, and older ones that still have loads
--- not delivered (status below 4). TotalLoads counts the trip's current loads; Surname is the
--- driver's.
+-- not delivered (status below 4), newest first. TotalLoads counts the trip's current loads;
+-- Surname is the driver's.
 DROP FUNCTION IF EXISTS dalrivio_select_trips_withundeliveredloads CASCADE;
 CREATE FUNCTION dalrivio_select_trips_withundeliveredloads(tripstartdate timestamp, vehiclekey integer)
 RETURNS TABLE ("TripKey" integer, "TripStartDate" date, "TotalLoads" integer, "LoadsUnDelivered" integer,
@@ -17,5 +17,5 @@ LANGUAGE sql STABLE AS $$
     GROUP BY t.trip_key, u.surname
     HAVING t.trip_start_date >= dalrivio_select_trips_withundeliveredloads.tripstartdate::date
         OR count(l.load_key) FILTER (WHERE l.status_key < 4) > 0
-    ORDER BY t.trip_key;
+    ORDER BY t.trip_start_date DESC, t.trip_key DESC;
 $$;
