@@ -145,7 +145,7 @@ Partial Public Class FTrips
 
         tl.BeginUnboundLoad()
         For Each RootText As String In New String() {"MY VEHICLES", "MY ARTICS", "MY RIGIDS", "MY VANS", "VIRTUAL VEHICLES", "SUB CONTRACTORS"}
-            tl.AppendNode(New Object() {RootText}, Nothing)
+            tl.AppendNode(New Object() {RootText}, -1)
         Next
         tl.EndUnboundLoad()
 

@@ -233,12 +233,14 @@ Public Class TripsTests
         Return CType(Trips.LookUpCustomer.Properties.DataSource, DataTable).Select("Name = '" & name & "'")(0)("DirectoryKey")
     End Function
 
-    ' The open print preview's header lines and its row count.
+    ' The open print preview's header lines and its row count (its lines: the header, the captions,
+    ' a line a row, the totals).
     Private Function Preview() As String()
         Ui.Pump()
-        Dim window = Application.OpenForms.Cast(Of Form).Single(Function(f) f.Text = "Print Preview")
-        Dim header = window.Controls.OfType(Of Label).First(Function(l) l.Dock = DockStyle.Top).Text
-        Return header.Split({vbCr, vbLf}, StringSplitOptions.RemoveEmptyEntries).Concat({CStr(window.Controls.OfType(Of DataGridView).Single().Rows.Count)}).ToArray()
+        Dim window = Application.OpenForms.Cast(Of Form).Last(Function(f) f.Text = "Print Preview")
+        Dim lines = window.Controls.Find("Pages", True).Single().Text.Split(ChrW(10)).ToList()
+        Dim captions = lines.FindIndex(Function(l) l.Contains(vbTab))
+        Return lines.Take(captions).Concat({CStr(lines.Count - captions - 2)}).ToArray()
     End Function
 
     ' Loads a SQL file of the test folder into the test database, as TestDatabase loads TestData.sql.
