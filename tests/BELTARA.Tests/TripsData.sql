@@ -27,11 +27,15 @@ UPDATE trips SET trip_start_date = current_date WHERE trip_instructions LIKE 'TT
 
 -- Bookings: an export (GB to France, hazardous), an import (France to GB) and a domestic one.
 INSERT INTO bookings (customer_key, customer_reference, hazardous, country_of_origin_key,
-                      country_of_destination_key, status_key)
-SELECT (SELECT directory_key FROM directory WHERE name = v.customer), v.ref, v.hazardous, v.origin, v.destination, 2
+                      country_of_destination_key, status_key, collect_name, collect_town, collect_postcode,
+                      deliver_name, deliver_town, deliver_postcode)
+SELECT (SELECT directory_key FROM directory WHERE name = v.customer), v.ref, v.hazardous, v.origin, v.destination, 2,
+       'TT COLLECT', 'GRIMSBY', 'DN31 1AA', 'TT DELIVER', 'LEEDS', 'LS1 1AA'
 FROM (VALUES ('TRIPTEST CUSTOMER A', 'TT-EXP-001', 1, 1, 3), ('TRIPTEST CUSTOMER B', 'TT-IMP-002', 0, 3, 1),
              ('TRIPTEST CUSTOMER A', 'TT-DOM-003', 0, 1, 1)) AS v (customer, ref, hazardous, origin, destination)
 WHERE NOT EXISTS (SELECT 1 FROM bookings b WHERE b.customer_reference = v.ref);
+UPDATE bookings SET collect_date = current_date, deliver_date = current_date + 1
+WHERE customer_reference IN ('TT-EXP-001', 'TT-IMP-002', 'TT-DOM-003');
 
 INSERT INTO booking_items (booking_key, quantity, package_description, weight)
 SELECT b.booking_key, 1, 'PALLET', 1000
