@@ -150,6 +150,7 @@ Public Class TripsTests
     ' J34
     <Test>
     Public Sub OpensTheRowsBookingAndLoad()
+        Global.BELTARA.My.Settings.DefaultBookingViewer = "SIMPLE (Single Item)"
         Search(2, "TT-IMP")
         Dim opened As New List(Of String)
         Dim record As Action(Of Form) = Sub(f)
