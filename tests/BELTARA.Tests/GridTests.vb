@@ -58,6 +58,8 @@ Public Class GridTests
     <Test>
     Public Sub UsersGridShowsTheUsersAndTheClickedRowReachesTheScreensHandlers()
         Dim users = OpenScreen(Of FUsers)(Function(p) p.btnUsers)
+        ' Only the fixed test users, so that the grid keeps an empty area below its rows.
+        DirectCast(users.gcUsers.DataSource, DataTable).DefaultView.RowFilter = "Email LIKE 'test.%'"
         Dim row = Cells(users.GridView1, "Email").IndexOf("test.booking@tests.example")
         Assert.AreEqual("test.booking@tests.example", users.gcUsers.Rows(row).Cells("Email").FormattedValue)
 
