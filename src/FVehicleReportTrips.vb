@@ -327,7 +327,11 @@ Public Class FVehicleReportTrips
 
         Next
 
-        SelectTripListByVehicleKey(CInt(TxtVehicleReg.Tag))
+        If LblVehicle.Text = "Vehicle" Then
+            SelectTripListByVehicleKey(CInt(TxtVehicleReg.Tag))
+        Else
+            SelectTripListByHaulierKey(CInt(TxtVehicleReg.Tag))
+        End If
         ' RowToSelect is the handle of the last completed row, or 0 if no row was completed.
         GridView1.MakeRowVisible(RowToSelect)
 

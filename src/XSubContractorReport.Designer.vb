@@ -395,8 +395,6 @@ Partial Class XSubContractorReport
         '
         Me.CompanyName.Description = "CompanyName"
         Me.CompanyName.Name = "CompanyName"
-        Me.CompanyName.Type = GetType(Integer)
-        Me.CompanyName.ValueInfo = "0"
         '
         'XrLabel5
         '

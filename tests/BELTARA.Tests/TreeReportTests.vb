@@ -80,10 +80,13 @@ Public Class TreeReportTests
         trips.Close()
     End Sub
 
-    ''' <summary>The preview's bands as shown, one line a band: its name, then its labels' texts in reading order.</summary>
-    Private Shared Function Preview(report As XtraReport) As List(Of String)
-        Dim tool As New ReportPrintTool(report)
-        tool.ShowPreview()
+    ''' <summary>The preview's bands as shown, one line a band: its name, then its labels' texts in reading order.
+    ''' Nothing: the preview the program opened.</summary>
+    Friend Shared Function Preview(report As XtraReport) As List(Of String)
+        If report IsNot Nothing Then
+            Dim tool As New ReportPrintTool(report)
+            tool.ShowPreview()
+        End If
         Ui.Pump()
         Dim window = Application.OpenForms.Cast(Of Form)().Last(Function(f) f.Text = "Print Preview")
         Dim page = window.Controls.Find("Page", True).Single()

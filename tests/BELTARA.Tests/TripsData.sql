@@ -59,3 +59,26 @@ WHERE NOT EXISTS (SELECT 1 FROM loads l WHERE l.description = v.marker);
 UPDATE loads SET status_key = CASE description WHEN 'TT LOAD 3' THEN 3 WHEN 'TT LOAD 4' THEN 1 WHEN 'TT LOAD 5' THEN 4 ELSE 2 END,
                  collect_date = current_date, deliver_date = current_date + 1
 WHERE description LIKE 'TT LOAD %';
+
+-- For TripOperationsTests: a domestic booking whose two loads the tests put on trips they make with
+-- FTripsAdd; every load puts them back on no trip, unassigned, not e-mailed or sent, with no unit.
+INSERT INTO bookings (customer_key, customer_reference, status_key, collect_name, collect_town, collect_postcode,
+                      deliver_name, deliver_town, deliver_postcode)
+SELECT directory_key, 'TO-OPS-001', 2, 'TO COLLECT', 'HULL', 'HU1 1AA', 'TO DELIVER', 'YORK', 'YO1 1AA'
+FROM directory WHERE name = 'TRIPTEST CUSTOMER B'
+  AND NOT EXISTS (SELECT 1 FROM bookings b WHERE b.customer_reference = 'TO-OPS-001');
+UPDATE bookings SET collect_date = current_date, deliver_date = current_date + 1, unit_trailer_no = NULL
+WHERE customer_reference = 'TO-OPS-001';
+INSERT INTO booking_items (booking_key, quantity, package_description, weight)
+SELECT booking_key, 2, 'PALLET', 800 FROM bookings b WHERE b.customer_reference = 'TO-OPS-001'
+  AND NOT EXISTS (SELECT 1 FROM booking_items i WHERE i.booking_key = b.booking_key);
+INSERT INTO loads (booking_item_key, description, weight, customers_rate, actual_rate,
+                   collect_name, collect_town, collect_postcode, deliver_name, deliver_town, deliver_postcode)
+SELECT i.booking_item_key, v.marker, 400, 90, 90, 'TO COLLECT', 'HULL', 'HU1 1AA', 'TO DELIVER', 'YORK', 'YO1 1AA'
+FROM (VALUES ('TO LOAD 1'), ('TO LOAD 2')) AS v (marker)
+JOIN bookings b ON b.customer_reference = 'TO-OPS-001'
+JOIN booking_items i ON i.booking_key = b.booking_key
+WHERE NOT EXISTS (SELECT 1 FROM loads l WHERE l.description = v.marker);
+UPDATE loads SET trip_key = 1, status_key = 1, email_sent = false, mobile_status = 0,
+                 collect_date = current_date, deliver_date = current_date + 1
+WHERE description LIKE 'TO LOAD %';
