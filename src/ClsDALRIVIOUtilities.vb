@@ -537,7 +537,7 @@ Partial Public Class ClsDALRIVIOUtilities
 
         Try
             DownloadFileInfo = Await File.DownloadAsync()
-            DownloadedFile = IO.File.OpenWrite(DestinationDirectory & FileToDownload)
+            DownloadedFile = IO.File.Create(DestinationDirectory & FileToDownload)
             Await DownloadFileInfo.Content.CopyToAsync(DownloadedFile)
             Await DownloadedFile.FlushAsync()
 

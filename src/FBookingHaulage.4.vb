@@ -82,6 +82,7 @@ Partial Public Class FBookingHaulage
                 ' inserting a second booking.
                 BookingType = 2
                 Me.Text = "Booking (" & BookingKey & ")"
+                TxtBookingCreatedOn.Text = Now
                 XtraMessageBox.Show("Booking Saved!", "Info", MessageBoxButtons.OK, MessageBoxIcon.Information)
                 ' Items, finance, documents, events and completion are enabled only here because
                 ' each of them needs a saved BookingKey.

@@ -98,7 +98,7 @@ Partial Public Class FBookingHaulage
             txtDeliverContact.Text = "N/A"
             txtDeliverReference.Text = Dt.Rows(0).Item("DeliverReference")
 
-            Dim RequestedDeliver As Date = Dt.Rows(0).Item("CollectDate")
+            Dim RequestedDeliver As Date = Dt.Rows(0).Item("DeliverDate")
             DeRequestedDeliverDate.EditValue = RequestedDeliver
 
             TxtDestination.Text = Dt.Rows(0).Item("DestinationCustomsCode")
@@ -391,9 +391,6 @@ Partial Public Class FBookingHaulage
             Dim Data As New clsDALRIVIOData
             Dim Dt As DataTable = Data.SelectData(My.Settings.LiveConnectionString, "DALRIVIO_Select_BookingItem_List", pTable)
 
-            ' When no items come back, the grid keeps whatever data source it already had.
-            If Dt.Rows.Count = 0 Then Exit Sub
-
             ' ** Populate the grid on screen.
             gcItems.DataSource = Dt
 
@@ -582,6 +579,7 @@ Partial Public Class FBookingHaulage
                 ' ** Perform update
                 Dim AData As New clsDALRIVIOData
                 Dim ADone As Boolean = AData.UpdateData(My.Settings.LiveConnectionString, "DALRIVIO_Update_Booking_Status", pTable2)
+                BookingStatus = 2
 
                 SelectCostRevenue(BookingKey)
 

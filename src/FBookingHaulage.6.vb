@@ -51,9 +51,9 @@ Partial Public Class FBookingHaulage
         End If
 
         If e.Column.FieldName = "CWeight" Then
-            Dim Deck As Decimal = CType(GridView1.GetRowCellValue(e.RowHandle, "Deck"), Decimal)
-            Dim Cube As Decimal = CType(GridView1.GetRowCellValue(e.RowHandle, "Cube"), Decimal)
-            Dim Weight As Integer = CType(GridView1.GetRowCellValue(e.RowHandle, "Weight"), Integer)
+            Dim Deck As Decimal = CType(GridView2.GetRowCellValue(e.RowHandle, "Deck"), Decimal)
+            Dim Cube As Decimal = CType(GridView2.GetRowCellValue(e.RowHandle, "Cube"), Decimal)
+            Dim Weight As Integer = CType(GridView2.GetRowCellValue(e.RowHandle, "Weight"), Integer)
             Dim Chargeableweight As Integer
             Dim DALRIVIOUtil As New ClsDALRIVIOUtilities
             ' Deck and cube figures are each turned into kilos, then combined with the actual
@@ -88,11 +88,10 @@ Partial Public Class FBookingHaulage
             ' Loads are read from the live connection for the current BookingKey.
             ReturnTable = SQL.SelectData(My.Settings.LiveConnectionString, "DALRIVIO_Select_Loads", ParamTable)
 
+            gcLoads.DataSource = ReturnTable
             If ReturnTable.Rows.Count <> 0 Then
 
-                ' The loads grid is bound and enabled only when at least one load exists for the
-                ' booking.
-                gcLoads.DataSource = ReturnTable
+                ' The loads grid is enabled only when at least one load exists for the booking.
                 gcLoads.Enabled = True
 
             Else
@@ -341,13 +340,7 @@ Partial Public Class FBookingHaulage
 
             ReturnTable = SQL.SelectData(My.Settings.LiveConnectionString, "DALRIVIO_Select_BookingCostRevenue", ParamTable)
 
-            If ReturnTable.Rows.Count <> 0 Then
-
-                gcFinance.DataSource = ReturnTable
-
-            Else
-
-            End If
+            gcFinance.DataSource = ReturnTable
 
             ' The running profit and loss total is reset to zero on every reload of the finance
             ' lines.

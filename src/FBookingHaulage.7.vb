@@ -11,6 +11,7 @@ Partial Public Class FBookingHaulage
         ' The status change and unlock happen before the audit event, so the event is written only
         ' after the booking has been reopened.
         Call UpdateBookingStatus(BookingKey, 3)
+        BookingStatus = 3
 
         Call LockBooking(False)
 
@@ -76,6 +77,7 @@ Partial Public Class FBookingHaulage
             End If
 
             MessageBox.Show("Load Deleted!", "Info", MessageBoxButtons.OK, MessageBoxIcon.Information)
+            SelectLoads()
         End If
 
     End Sub
@@ -104,7 +106,7 @@ Partial Public Class FBookingHaulage
             SQLParamaters.Rows.Add("@BookingItemKey", BookingItemKey)
 
             clsDALRIVIOData = New clsDALRIVIOData
-            Dim Result As Boolean = clsDALRIVIOData.UpdateData(My.Settings.LiveConnectionString, "DALRIVIO_Update_Item_Delete", SQLParamaters)
+            Dim Result As Boolean = clsDALRIVIOData.UpdateData(My.Settings.LiveConnectionString, "DALRIVIO_Update_BookingItem_Delete", SQLParamaters)
 
             ' The description embeds the item key, e.g. key 42 gives "Item 42 Deleted".
             If Result = True Then
@@ -122,6 +124,7 @@ Partial Public Class FBookingHaulage
                 Dim EventID As Integer = clsDALRIVIOEvent.InsertData(My.Settings.LiveConnectionString, "DALRIVIO_Insert_EventV2", EventParamaters)
 
             End If
+            SelectBookingItems()
         End If
     End Sub
 

@@ -2,13 +2,13 @@
 ' with the dialogs the form opens; bookings are entered through the form itself.
 Public Class BookingTests
 
-    Private Shared Customer As String
-    Private Shared Tag As String
+    Friend Shared Customer As String
+    Friend Shared Tag As String
     Private Parent As FParent
 
     ' FParent with its Bookings screen shown, as a user gets it from the side menu. The first call
     ' enters this run's customer (also a supplier) in the directory entry form.
-    Private Function OpenBookings() As FBookings
+    Friend Function OpenBookings() As FBookings
         Ui.SignIn()
         Global.BELTARA.My.Settings.DefaultBookingViewer = "SIMPLE (Single Item)"
         If Customer Is Nothing Then
@@ -48,7 +48,7 @@ Public Class BookingTests
     ' A dialog answer that works on the open form once the timer's tick is over; what it throws
     ' closes the form and fails the test.
     Private Shared Failure As Exception
-    Private Shared Function Later(Of T As Form)(work As Action(Of T)) As Action(Of Form)
+    Friend Shared Function Later(Of T As Form)(work As Action(Of T)) As Action(Of Form)
         Return Sub(f) f.BeginInvoke(Sub()
                                         Try
                                             work(CType(f, T))
@@ -84,7 +84,7 @@ Public Class BookingTests
     End Sub
 
     ' A new booking entered with "Add Booking"; returns its key.
-    Private Shared Function NewBooking(bookings As FBookings, reference As String, Optional hazardous As Boolean = False) As Integer
+    Friend Shared Function NewBooking(bookings As FBookings, reference As String, Optional hazardous As Boolean = False) As Integer
         Dim key = 0
         Ui.Answering(Sub() bookings.btnAddbooking.PerformClick(),
                      Later(Of FBookingHaulageSimple)(Sub(f)
@@ -109,14 +109,14 @@ Public Class BookingTests
     End Function
 
     ' Finds the booking by number and focuses its row.
-    Private Shared Sub Focus(bookings As FBookings, key As Integer)
+    Friend Shared Sub Focus(bookings As FBookings, key As Integer)
         bookings.RgSearch.SelectedIndex = 0
         bookings.TxtSearchKey.Text = CStr(key)
         bookings.BtnSearch.PerformClick()
         bookings.GridView1.FocusedRowHandle = 0
     End Sub
 
-    Private Shared Function Query(procedure As String, ParamArray parameters() As Object) As DataTable
+    Friend Shared Function Query(procedure As String, ParamArray parameters() As Object) As DataTable
         Dim table As New DataTable
         table.Columns.Add("Name", GetType(String))
         table.Columns.Add("Value", GetType(Object))
@@ -127,17 +127,17 @@ Public Class BookingTests
     End Function
 
     ' What the framework calls when a user clicks, leaves or double-clicks a control.
-    Private Shared Sub Raise(control As Control, method As String)
+    Friend Shared Sub Raise(control As Control, method As String)
         control.GetType().GetMethod(method, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(control, {EventArgs.Empty})
     End Sub
 
     ' The trips screen's part, which no form of this area does: the booking's load put on a trip.
-    Private Shared Sub LoadOnTrip(key As Integer)
+    Friend Shared Sub LoadOnTrip(key As Integer)
         Query("DALRIVIO_Update_Load_Status", "@LoadKey", Query("DALRIVIO_Select_Loads", "@BookingKey", key).Rows(0)("LoadKey"), "@StatusKey", 2)
     End Sub
 
     ' Marks the booking's load delivered, ticks Booking Complete and saves: the booking is complete.
-    Private Shared Sub Complete(bookings As FBookings, key As Integer)
+    Friend Shared Sub Complete(bookings As FBookings, key As Integer)
         LoadOnTrip(key)
         OpenBooking(bookings, key, Sub(f)
                                        f.BtnMarkDelivered.PerformClick()

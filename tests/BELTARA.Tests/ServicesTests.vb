@@ -98,7 +98,7 @@ Public Class ServicesTests
             Dim documents = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.Personal), "DALRIVIO TMS", "Documents")
             IO.Directory.CreateDirectory(documents)
             Dim target = Path.Combine(documents, name)
-            File.Delete(target)
+            File.WriteAllBytes(target, New Byte(data.Length + 999) {}) ' an older, longer file of that name
             ' CopyFileFromAzureFileshare is an Async Sub: the watcher tells when it ends and catches what it throws.
             Dim watcher As New AsyncSubWatcher
             Dim previous = SynchronizationContext.Current
