@@ -178,19 +178,23 @@ Public Class TripsTests
     <Test>
     Public Sub TrackingRefusesLoadsOnNoTripAndAsksBeforeUndelivering()
         Search(2, "TT-DOM")
-        Dim onNoTrip = Trips.GridView1.GetRowCellValue(0, "LoadKey")
+        ' The two loads of the booking: one on no trip (status 1), one delivered; their order follows their keys.
+        Dim noTripRow = If(CInt(Trips.GridView1.GetRowCellValue(0, "LoadStatus")) = 1, 0, 1)
+        Dim deliveredRow = 1 - noTripRow
+        Trips.GridView1.FocusedRowHandle = noTripRow
+        Dim onNoTrip = Trips.GridView1.GetRowCellValue(noTripRow, "LoadKey")
         Assert.AreEqual({"Info: " & onNoTrip & " has not been assigned to a trip - its status will not be changed"}, Ui.Answering(Sub() Trips.MnuLoadCollected.PerformClick(), DialogResult.OK))
         Assert.AreEqual({"Info: Load No: " & onNoTrip & " has not been assigned to a trip - its status will not be changed"}, Ui.Answering(Sub() Trips.MnuLoadDelivered.PerformClick(), DialogResult.OK))
-        Assert.AreEqual(1, Trips.GridView1.GetRowCellValue(0, "LoadStatus"))
-        Trips.GridView1.FocusedRowHandle = 1
-        Dim delivered = Trips.GridView1.GetRowCellValue(1, "LoadKey")
+        Assert.AreEqual(1, Trips.GridView1.GetRowCellValue(noTripRow, "LoadStatus"))
+        Trips.GridView1.FocusedRowHandle = deliveredRow
+        Dim delivered = Trips.GridView1.GetRowCellValue(deliveredRow, "LoadKey")
         Dim seen = Ui.Answering(Sub() Trips.MnuLoadCollected.PerformClick(), DialogResult.No)
         Assert.AreEqual(1, seen.Count)
         StringAssert.StartsWith("Info: Load No: " & delivered & " is marked as Delivered", seen(0))
-        Assert.AreEqual(4, Trips.GridView1.GetRowCellValue(1, "LoadStatus"))
-        Trips.GridView1.FocusedRowHandle = 1
+        Assert.AreEqual(4, Trips.GridView1.GetRowCellValue(deliveredRow, "LoadStatus"))
+        Trips.GridView1.FocusedRowHandle = deliveredRow
         Ui.Answering(Sub() Trips.MnuLoadCollected.PerformClick(), DialogResult.Yes, DialogResult.OK)
-        Assert.AreEqual(3, Trips.GridView1.GetRowCellValue(1, "LoadStatus"))
+        Assert.AreEqual(3, Trips.GridView1.GetRowCellValue(deliveredRow, "LoadStatus"))
     End Sub
 
     ' The root node with this text.
