@@ -5,8 +5,9 @@ Imports System.IO
 
 Public Class ShellTests
 
-    ' The booking item (TestData.sql) whose loads these tests add.
-    Private Const TestItemKey As Integer = 800008
+    ' A customer's booking with one item, made once a run through the program's procedures; the
+    ' tests add its loads.
+    Private Shared TestBooking, TestItem As Integer
 
     Private Shared Function Parameters(ParamArray pairs() As Object) As DataTable
         Dim table As New DataTable
@@ -18,11 +19,17 @@ Public Class ShellTests
         Return table
     End Function
 
+    Private Shared Function Insert(procedure As String, ParamArray pairs() As Object) As Integer
+        Return New clsDALRIVIOData().InsertData(Global.BELTARA.My.Settings.LiveConnectionString, procedure, Parameters(pairs))
+    End Function
+
     ' A load to deliver on the day, put at the status (1 on no trip, 2 on a trip, 4 delivered).
     Private Shared Function AddLoad(day As Date, status As Integer) As Integer
-        Dim data As New clsDALRIVIOData
-        Dim connection = Global.BELTARA.My.Settings.LiveConnectionString
-        Dim key = data.InsertData(connection, "DALRIVIO_Insert_Load", Parameters("@BookingItemKey", TestItemKey, "@DeliverName", "SHELL TESTS", "@DeliverDate", day))
+        If TestItem = 0 Then
+            TestBooking = Insert("DALRIVIO_Insert_Booking", "@CustomerKey", Insert("DALRIVIO_Insert_Directory", "@Name", "SHELL TESTS CUSTOMER", "@IsCustomer", True), "@CustomerReference", "SHELL TESTS")
+            TestItem = Insert("DALRIVIO_Insert_BookingItem", "@BookingKey", TestBooking, "@Quantity", 1, "@PackageDescription", "PALLET")
+        End If
+        Dim key = Insert("DALRIVIO_Insert_Load", "@BookingItemKey", TestItem, "@DeliverName", "SHELL TESTS", "@DeliverDate", day)
         SetStatus(key, status)
         Return key
     End Function
@@ -352,19 +359,22 @@ Public Class ShellTests
         Dim day = Today.AddDays(30)
         Dim loads = {AddLoad(day, 1), AddLoad(day, 3), AddLoad(day, 4)}
         Dim listed As List(Of Integer) = Nothing
-        Dim booking As Object = Nothing
-        ' The booking opens in the viewer the settings name (the simple one by default).
-        Dim answer = New Action(Of Form)(Sub(f)
-                                             If TypeOf f Is FBookingHaulageSimple Then booking = DirectCast(f, FBookingHaulageSimple).BookingKey
-                                             f.Close()
-                                         End Sub)
+        Dim opened As Object = Nothing
+        ' The booking opens in the viewer the settings name (the simple one by default); it is closed
+        ' once it has drawn (Mono loses its X connection when a form closes as it first paints).
+        Dim answer = New Action(Of Form)(Sub(f) f.BeginInvoke(Sub()
+                                                                  opened = DirectCast(f, FBookingHaulageSimple).BookingKey
+                                                                  Ui.Pump()
+                                                                  f.Close()
+                                                              End Sub))
         ViewUndelivered(parent, day, Sub(form)
                                          listed = ListedLoads(form)
+                                         form.GridView1.FocusedRowHandle = listed.IndexOf(loads(0))
                                          form.MnuViewLoad.PerformClick()
-                                     End Sub, answer, answer, answer)
+                                     End Sub, answer)
         CollectionAssert.IsSubsetOf(loads.Take(2), listed)
         CollectionAssert.DoesNotContain(listed, loads(2))
-        Assert.AreEqual(800008, booking)
+        Assert.AreEqual(TestBooking, opened)
         parent.Dispose()
     End Sub
 
@@ -388,7 +398,7 @@ Public Class ShellTests
         Assert.AreEqual({"Info: " & unassigned & " has not been assigned to a trip - its status will not be changed", "Info: 1 load/s delivered"}, seen)
         Assert.AreEqual({unassigned}, listedAfter.ToArray())
         Assert.AreEqual({1, 4}, {LoadStatus(unassigned), LoadStatus(assigned)})
-        Dim events = New clsDALRIVIOData().SelectData(Global.BELTARA.My.Settings.LiveConnectionString, "DALRIVIO_Select_Events_List", Parameters("@EventType", 10, "@BookingKey", 800008))
+        Dim events = New clsDALRIVIOData().SelectData(Global.BELTARA.My.Settings.LiveConnectionString, "DALRIVIO_Select_Events_List", Parameters("@EventType", 10, "@BookingKey", TestBooking))
         Assert.AreEqual(1, events.Select("EventDesciption = 'Load " & assigned & " marked as delivered' AND EventBy = 'test.admin@tests.example'").Length)
 
         SetStatus(unassigned, 2)

@@ -134,12 +134,6 @@ BEGIN
     END LOOP;
 END $$;
 
--- ShellTests (dashboard, FLoads, trip schedule): a booking with one item whose loads the tests add
--- with DALRIVIO_Insert_Load, and a trip starting today. Each run starts with none of its loads.
-INSERT INTO bookings (booking_key, customer_reference) VALUES (800008, 'SHELL TESTS')
-ON CONFLICT (booking_key) DO NOTHING;
-INSERT INTO booking_items (booking_item_key, booking_key, quantity, package_description) VALUES (800008, 800008, 1, 'PALLET')
-ON CONFLICT (booking_item_key) DO NOTHING;
-UPDATE loads SET entry_current = false WHERE booking_item_key = 800008;
+-- ShellTests (trip schedule): a trip starting today.
 INSERT INTO trips (trip_key, trip_start_date, trip_instructions) VALUES (800008, current_date, 'SHELL TESTS TRIP')
 ON CONFLICT (trip_key) DO UPDATE SET trip_start_date = current_date;
