@@ -133,3 +133,7 @@ BEGIN
         VALUES (item, r.trip, 4, 1, r.kilos, r.revenue, 'GRIMSBY', r.collect_date, 'LEEDS', r.deliver_date);
     END LOOP;
 END $$;
+
+-- ShellTests (trip schedule): a trip starting today.
+INSERT INTO trips (trip_key, trip_start_date, trip_instructions) VALUES (800008, current_date, 'SHELL TESTS TRIP')
+ON CONFLICT (trip_key) DO UPDATE SET trip_start_date = current_date;
