@@ -425,30 +425,7 @@ Partial Public Class FTrips
                 End If
             End If
 
-            Dim UpdateLoadTable As New DataTable
-            UpdateLoadTable.Columns.Add("Name", GetType(System.String))
-            UpdateLoadTable.Columns.Add("Value", GetType(System.Object))
-            UpdateLoadTable.Rows.Add("@LoadKey", LoadKey)
-            UpdateLoadTable.Rows.Add("@StatusKey", 3)
-
-            Dim UpdateLoadSQL As New clsDALRIVIOData
-            UpdateLoadSQL.UpdateData(My.Settings.LiveConnectionString, "DALRIVIO_Update_Load_Status", UpdateLoadTable)
-
-            Dim EventTable As New DataTable
-            EventTable.Columns.Add("Name", GetType(System.String))
-            EventTable.Columns.Add("Value", GetType(System.Object))
-            EventTable.Rows.Add("@EventType", 18)
-            EventTable.Rows.Add("@EventBy", My.Settings.MyEmailAddress)
-            EventTable.Rows.Add("@EventReference", BookingKey)
-            EventTable.Rows.Add("@EventDescription", "Load " & LoadKey & " marked as Collected")
-            EventTable.Rows.Add("@BookingKey", BookingKey)
-
-            Dim EventSQLret As New clsDALRIVIOData
-            EventSQLret.InsertData(My.Settings.LiveConnectionString, "DALRIVIO_Insert_EventV2", EventTable)
-
-            MessageBox.Show("Load No: " & LoadKey & " Marked as Collected", "Info", MessageBoxButtons.OK, MessageBoxIcon.Information)
-
-            RefreshLoadList()
+            MarkLoad(LoadKey, BookingKey, 3, 18, "Load " & LoadKey & " marked as Collected", "Collected")
 
         End If
 
@@ -466,32 +443,41 @@ Partial Public Class FTrips
 
         Else
 
-            Dim UpdateLoadTable As New DataTable
-            UpdateLoadTable.Columns.Add("Name", GetType(System.String))
-            UpdateLoadTable.Columns.Add("Value", GetType(System.Object))
-            UpdateLoadTable.Rows.Add("@LoadKey", LoadKey)
-            UpdateLoadTable.Rows.Add("@StatusKey", 4)
-
-            Dim UpdateLoadSQL As New clsDALRIVIOData
-            UpdateLoadSQL.UpdateData(My.Settings.LiveConnectionString, "DALRIVIO_Update_Load_Status", UpdateLoadTable)
-
-            Dim EventTable As New DataTable
-            EventTable.Columns.Add("Name", GetType(System.String))
-            EventTable.Columns.Add("Value", GetType(System.Object))
-            EventTable.Rows.Add("@EventType", 10)
-            EventTable.Rows.Add("@EventBy", My.Settings.MyEmailAddress)
-            EventTable.Rows.Add("@EventReference", BookingKey)
-            EventTable.Rows.Add("@EventDescription", "Load: " & LoadKey & " marked as delivered")
-            EventTable.Rows.Add("@BookingKey", BookingKey)
-
-            Dim EventSQLret As New clsDALRIVIOData
-            EventSQLret.InsertData(My.Settings.LiveConnectionString, "DALRIVIO_Insert_EventV2", EventTable)
-
-            MessageBox.Show("Load No: " & LoadKey & " Marked as Delivered", "Info", MessageBoxButtons.OK, MessageBoxIcon.Information)
-
-            RefreshLoadList()
+            MarkLoad(LoadKey, BookingKey, 4, 10, "Load: " & LoadKey & " marked as delivered", "Delivered")
 
         End If
+
+    End Sub
+
+    ''' <summary>
+    ''' Sets the load's status, logs the event against its booking, says so and reads the list again.
+    ''' </summary>
+    Private Sub MarkLoad(LoadKey As Integer, BookingKey As Integer, StatusKey As Integer, EventType As Integer, EventDescription As String, Marked As String)
+
+        Dim UpdateLoadTable As New DataTable
+        UpdateLoadTable.Columns.Add("Name", GetType(System.String))
+        UpdateLoadTable.Columns.Add("Value", GetType(System.Object))
+        UpdateLoadTable.Rows.Add("@LoadKey", LoadKey)
+        UpdateLoadTable.Rows.Add("@StatusKey", StatusKey)
+
+        Dim UpdateLoadSQL As New clsDALRIVIOData
+        UpdateLoadSQL.UpdateData(My.Settings.LiveConnectionString, "DALRIVIO_Update_Load_Status", UpdateLoadTable)
+
+        Dim EventTable As New DataTable
+        EventTable.Columns.Add("Name", GetType(System.String))
+        EventTable.Columns.Add("Value", GetType(System.Object))
+        EventTable.Rows.Add("@EventType", EventType)
+        EventTable.Rows.Add("@EventBy", My.Settings.MyEmailAddress)
+        EventTable.Rows.Add("@EventReference", BookingKey)
+        EventTable.Rows.Add("@EventDescription", EventDescription)
+        EventTable.Rows.Add("@BookingKey", BookingKey)
+
+        Dim EventSQLret As New clsDALRIVIOData
+        EventSQLret.InsertData(My.Settings.LiveConnectionString, "DALRIVIO_Insert_EventV2", EventTable)
+
+        MessageBox.Show("Load No: " & LoadKey & " Marked as " & Marked, "Info", MessageBoxButtons.OK, MessageBoxIcon.Information)
+
+        RefreshLoadList()
 
     End Sub
 
