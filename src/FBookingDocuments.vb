@@ -16,6 +16,8 @@ Public Class FBookingDocuments
     Private Sub BtnAddDocument_Click(sender As Object, e As EventArgs) Handles BtnAddDocument.Click
         Dim frm As New FBookingDocumentsAdd
         frm.TxtBookingKey.Text = TxtBookingNo.Text
+        ' FBookingDocumentsAdd uploads into the folder of the AzureDocumentDirectory setting.
+        My.Settings.AzureDocumentDirectory = TxtAzureDirectory.Text
         frm.ShowDialog()
         If frm.DialogResult = DialogResult.OK Then
             SelectDocuments()
@@ -35,11 +37,10 @@ Public Class FBookingDocuments
         Try
             Cursor.Current = Cursors.WaitCursor
 
-            ' FBookingDocumentsAdd uploads into the AzureDocumentDirectory setting, so the copy
-            ' comes from there.
+            ' The copy comes from the booking's folder, which BtnAddDocument_Click uploads into.
             If File.Exists(LocalFile) Then File.Delete(LocalFile)
             Dim DALRIVIOUtils As New ClsDALRIVIOUtilities
-            DALRIVIOUtils.CopyFileFromAzureFileshare(FileName, My.Settings.AzureStorageAccount, My.Settings.AzureShareName, My.Settings.AzureDocumentDirectory)
+            DALRIVIOUtils.CopyFileFromAzureFileshare(FileName, My.Settings.AzureStorageAccount, My.Settings.AzureShareName, TxtAzureDirectory.Text)
 
             ' The copy finishes on this thread after the call returns, so wait until the file is
             ' written and closed.

@@ -83,6 +83,14 @@ Partial Public Class FBookingHaulage
                 BookingType = 2
                 Me.Text = "Booking (" & BookingKey & ")"
                 TxtBookingCreatedOn.Text = Now
+                ' The update below sends the countries of the customs codes that a reopened booking holds.
+                Dim pSaved As New DataTable
+                pSaved.Columns.Add("Name", GetType(System.String))
+                pSaved.Columns.Add("Value", GetType(System.Object))
+                pSaved.Rows.Add("@BookingKey", BookingKey)
+                Dim DtSaved As DataTable = cDALRIVIO.SelectData(My.Settings.LiveConnectionString, "DALRIVIO_Select_Booking_List", pSaved)
+                TxtOrigin.Text = DtSaved.Rows(0).Item("OriginCustomsCode")
+                TxtDestination.Text = DtSaved.Rows(0).Item("DestinationCustomsCode")
                 XtraMessageBox.Show("Booking Saved!", "Info", MessageBoxButtons.OK, MessageBoxIcon.Information)
                 ' Items, finance, documents, events and completion are enabled only here because
                 ' each of them needs a saved BookingKey.

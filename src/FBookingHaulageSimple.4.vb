@@ -58,6 +58,14 @@ Partial Public Class FBookingHaulageSimple
                 BookingType = 2
                 Me.Text = "Booking (" & BookingKey & ")"
                 TxtBookingCreatedOn.Text = Now
+                ' The update branch sends the countries of the customs codes that a reopened booking holds.
+                Dim SavedParams As New DataTable
+                SavedParams.Columns.Add("Name", System.Type.GetType("System.String"))
+                SavedParams.Columns.Add("Value", System.Type.GetType("System.Object"))
+                SavedParams.Rows.Add("@BookingKey", BookingKey)
+                Dim SavedDt As DataTable = MyData.SelectData(My.Settings.LiveConnectionString, "DALRIVIO_Select_Booking_List", SavedParams)
+                TxtOrigin.Text = SavedDt.Rows(0)("OriginCustomsCode")
+                TxtDestination.Text = SavedDt.Rows(0)("DestinationCustomsCode")
 
 
                 'Insert a booking item

@@ -355,7 +355,7 @@ Namespace My
             End Set
         End Property
         
-        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Configuration.DefaultSettingValueAttribute("https://api.licensing.example/tms-authenticate-license"),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
         Public Property LicenseServerUrl() As String
@@ -367,7 +367,7 @@ Namespace My
             End Set
         End Property
         
-        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Configuration.DefaultSettingValueAttribute("https://geocoder.ls.hereapi.com/6.2/geocode.json"),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
         Public Property HereGeocoderUrl() As String
@@ -379,7 +379,7 @@ Namespace My
             End Set
         End Property
         
-        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Configuration.DefaultSettingValueAttribute("https://router.hereapi.com/v8/routes"),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
         Public Property HereRouterUrl() As String
@@ -391,7 +391,7 @@ Namespace My
             End Set
         End Property
         
-        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Configuration.DefaultSettingValueAttribute("https://driver-vehicle-licensing.api.gov.uk/vehicle-enquiry/v1/vehicles"),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
         Public Property VehicleEnquiryUrl() As String
@@ -403,7 +403,7 @@ Namespace My
             End Set
         End Property
         
-        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Configuration.DefaultSettingValueAttribute("https://beta.check-mot.service.gov.uk/trade/vehicles/mot-tests"),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
         Public Property MotTestsUrl() As String
@@ -415,7 +415,7 @@ Namespace My
             End Set
         End Property
         
-        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Configuration.DefaultSettingValueAttribute("https://beta.check-mot.service.gov.uk/trade/vehicles/annual-tests"),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
         Public Property AnnualTestsUrl() As String
@@ -427,7 +427,7 @@ Namespace My
             End Set
         End Property
         
-        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Configuration.DefaultSettingValueAttribute("smtp.office365.com"),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
         Public Property SmtpHost() As String
@@ -439,7 +439,7 @@ Namespace My
             End Set
         End Property
         
-        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Configuration.DefaultSettingValueAttribute("https://tms.vendor.example/request-password-reset"),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
         Public Property PasswordResetUrl() As String
@@ -451,7 +451,7 @@ Namespace My
             End Set
         End Property
         
-        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Configuration.DefaultSettingValueAttribute("https://updates.example/announcements"),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
         Public Property AnnouncementsUrl() As String

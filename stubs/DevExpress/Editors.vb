@@ -122,6 +122,12 @@ Namespace DevExpress.XtraEditors
         Public ReadOnly Property IconOptions As FormIconOptions
         Public ReadOnly Property Appearance As New AppearanceObject
         Public Property FormBorderEffect As FormBorderEffect
+
+        ''' <summary>A dialog that is never disposed is left alone by the finaliser: Mono's Dispose(False) would
+        ''' take the form from its owner and lay the owner out on the finaliser thread.</summary>
+        Protected Overrides Sub Dispose(disposing As Boolean)
+            If disposing Then MyBase.Dispose(disposing)
+        End Sub
     End Class
 
     ''' <summary>The suite's message box: shows a Windows Forms MessageBox.</summary>
@@ -931,7 +937,13 @@ Namespace DevExpress.XtraEditors
             If a.Font IsNot Nothing Then Font = a.Font
             If Not a.ForeColor.IsEmpty Then ForeColor = a.ForeColor
             If Not a.BackColor.IsEmpty Then BackColor = a.BackColor
-            DropDownStyle = If(_props.TextEditStyle = TextEditStyles.Standard AndAlso Not _props.ReadOnly, ComboBoxStyle.DropDown, ComboBoxStyle.DropDownList)
+            Dim style = If(_props.TextEditStyle = TextEditStyles.Standard AndAlso Not _props.ReadOnly, ComboBoxStyle.DropDown, ComboBoxStyle.DropDownList)
+            If DropDownStyle <> style Then
+                ' A list-only box shows no text outside its items: the value set before is chosen again.
+                Dim value = EditValue
+                DropDownStyle = style
+                EditValue = value
+            End If
         End Sub
     End Class
 
@@ -1213,7 +1225,23 @@ Namespace DevExpress.XtraEditors
                 CheckAlign = ContentAlignment.MiddleLeft
                 TextAlign = ContentAlignment.MiddleLeft
             End If
-            AutoCheck = Not _props.ReadOnly
+            AutoCheck = False
+        End Sub
+
+        ''' <summary>Click is raised with the state before the click. The box flips afterwards only when the
+        ''' handler neither showed a message (a modal loop, which runs the application's Idle) nor set the
+        ''' state itself.</summary>
+        Protected Overrides Sub OnClick(e As EventArgs)
+            Dim before = Checked
+            Dim modal = False
+            Dim idle As EventHandler = Sub() modal = True
+            AddHandler Application.Idle, idle
+            Try
+                MyBase.OnClick(e)
+            Finally
+                RemoveHandler Application.Idle, idle
+            End Try
+            If Not _props.ReadOnly AndAlso Not modal AndAlso Checked = before Then Checked = Not before
         End Sub
     End Class
 

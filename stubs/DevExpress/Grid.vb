@@ -43,6 +43,13 @@ Namespace DevExpress.XtraGrid
         Friend Const InvalidRowHandle As Integer = Integer.MinValue
         Private _mainView As BaseView
         Private _source As Object
+        ' Mono's grid clears its selection in Dispose before Control.Disposing is set.
+        Friend BeingDisposed As Boolean
+
+        Protected Overrides Sub Dispose(disposing As Boolean)
+            BeingDisposed = True
+            MyBase.Dispose(disposing)
+        End Sub
 
         Public Sub New()
             AutoGenerateColumns = False
@@ -1443,7 +1450,8 @@ Namespace DevExpress.XtraGrid.Views.Grid
         End Sub
 
         Private Sub Grid_SelectionChanged(sender As Object, e As EventArgs)
-            If OptionsSelection.MultiSelect Then RaiseEvent SelectionChanged(Me, New SelectionChangedEventArgs(CollectionChangeAction.Refresh, GridControl.InvalidRowHandle))
+            ' Mono's grid also raises it while it is being disposed, which is no selection by a user.
+            If OptionsSelection.MultiSelect AndAlso Not Grid.BeingDisposed Then RaiseEvent SelectionChanged(Me, New SelectionChangedEventArgs(CollectionChangeAction.Refresh, GridControl.InvalidRowHandle))
         End Sub
 
         Private Sub Grid_Click(sender As Object, e As EventArgs)

@@ -1,7 +1,7 @@
 ' Stands in for the licence server that ClsDALRIVIOUtilities.SendAPIRequest posts to when FLogin.Login
 ' signs in. It ALWAYS refuses: whatever is sent, the answer is the XML that FLogin reads, with State 0
 ' and a Message naming the e-mail address and version that were sent. No request, key or setting gets
-' any other State.
+' any other State. A GET gets a plain page: the vendor's web pages that the program opens.
 Imports System.Threading.Tasks
 Imports System.Xml.Linq
 Imports Microsoft.AspNetCore.Http
@@ -9,6 +9,13 @@ Imports Microsoft.AspNetCore.Http
 Public Module Licence
 
     Public Async Function Handle(context As HttpContext) As Task
+        If context.Request.Method = "GET" Then
+            ' The vendor's web pages (password reset, announcements) that the program opens: a plain page.
+            context.Response.ContentType = "text/html; charset=utf-8"
+            Await context.Response.WriteAsync("<html><body><p>Stand-in for the vendor's page " &
+                                              Net.WebUtility.HtmlEncode(context.Request.Path.Value) & ".</p></body></html>")
+            Return
+        End If
         If context.Request.Method <> "POST" Then
             context.Response.StatusCode = 405
             Return

@@ -207,6 +207,9 @@ Public Class BookingComplexTests
         Assert.That(seen, Has.Member(": File Added to Booking and Copied to Server!"))
         Assert.AreEqual({Customer, "SIGNED NOTE " & Tag, name, "SIGNED AT THE GATE", "Documents (1)"}, shown)
         Assert.AreEqual(IO.File.ReadAllText(source), IO.File.ReadAllText(downloaded))
+        ' The booking's month folder on the share (the stand-in keeps it under BELTARA_SHARE).
+        Dim share = If(Environment.GetEnvironmentVariable("BELTARA_SHARE"), "/tmp/beltara/share")
+        Assert.IsTrue(IO.File.Exists(IO.Path.Combine(share, Global.BELTARA.My.Settings.AzureShareName, Format(Today, "yyyyMM"), name)))
         IO.File.Delete(source)
         IO.File.Delete(downloaded)
     End Sub

@@ -230,6 +230,7 @@ Public Class BookingTests
         Dim seen = Ui.Answering(Sub() bookings.btnAddbooking.PerformClick(),
                                 Later(Of FBookingHaulageSimple)(Sub(f)
                                                                     Fill(f, "NEW" & Tag, "250")
+                                                                    f.txtDeliverCountry.Text = "FRANCE"
                                                                     f.btnSaveBooking.PerformClick()
                                                                     f.btnSaveBooking.PerformClick()
                                                                     key = f.BookingKey
@@ -243,6 +244,7 @@ Public Class BookingTests
         Dim booking = Query("DALRIVIO_Select_Booking_List", "@BookingKey", key).Rows(0)
         Assert.AreEqual(2, booking("StatusKey"))
         Assert.AreEqual(250D, booking("Revenue"))
+        Assert.AreEqual({"GB", "FR"}, {booking("OriginCustomsCode"), booking("DestinationCustomsCode")})
         Assert.AreEqual(1200, Query("DALRIVIO_Select_BookingItem_List", "@BookingKey", key).Rows(0)("Weight"))
         Assert.AreEqual(1, Query("DALRIVIO_Select_Loads", "@BookingKey", key).Rows(0)("LoadStatus"))
         Assert.AreEqual("Booking Created", Query("DALRIVIO_Select_Events_List", "@BookingKey", key).Rows(0)("EventDesciption"))
@@ -455,19 +457,25 @@ Public Class BookingTests
 
     <Test>
     Public Sub BookingCompleteIsRefusedUntilTheLoadIsDelivered()
+        ' The box's Click handler reads the state before the click; it ticks only where no message stops it.
         Dim bookings = OpenBookings()
         Dim key = NewBooking(bookings, "REFUSE" & Tag)
         Dim ticked As New List(Of Boolean)
-        Dim check = Sub(f As FBookingHaulageSimple)
-                        Raise(f.CeBookingComplete, "OnClick")
+        Dim click = Sub(f As FBookingHaulageSimple)
                         Raise(f.CeBookingComplete, "OnClick")
                         ticked.Add(f.CeBookingComplete.Checked)
                     End Sub
-        Dim seen = OpenBooking(bookings, key, check, DialogResult.OK, DialogResult.OK)
+        Dim seen = OpenBooking(bookings, key, click, DialogResult.OK)
+        LoadOnTrip(key)
+        seen.AddRange(OpenBooking(bookings, key, Sub(f)
+                                                     f.BtnMarkDelivered.PerformClick()
+                                                     click(f)
+                                                     click(f)
+                                                 End Sub, DialogResult.OK))
         Query("DALRIVIO_Update_Load_Delete", "@LoadKey", Query("DALRIVIO_Select_Loads", "@BookingKey", key).Rows(0)("LoadKey"))
-        seen.AddRange(OpenBooking(bookings, key, check, DialogResult.OK, DialogResult.OK))
-        Assert.AreEqual({": Booking Locked", ": Cannot Complete - Load Not Yet Delivered!", ": Booking Locked", "Info: Cannot Complete - Loads Not Yet Created!"}, seen)
-        Assert.AreEqual({False, False}, ticked)
+        seen.AddRange(OpenBooking(bookings, key, click, DialogResult.OK))
+        Assert.AreEqual({": Cannot Complete - Load Not Yet Delivered!", ": Booking Locked", "Info: Cannot Complete - Loads Not Yet Created!"}, seen)
+        Assert.AreEqual({False, True, True, False}, ticked)
     End Sub
 
     <Test>

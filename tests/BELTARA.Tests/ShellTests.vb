@@ -234,12 +234,18 @@ Public Class ShellTests
         parent.Dispose()
     End Sub
 
-    ' J7: closing ends the program the same way as J2 (Application.Exit), after the session is cleared.
+    ' J7: closing ends the program the same way as J2 (Application.Exit), after the session is cleared;
+    ' the grids of a screen shown before are disposed without a word.
     <Test>
     Public Sub ClosingTheMainWindowClearsTheSession()
         Dim parent = OpenParent()
-        parent.Close()
+        parent.btnUsers.PerformClick()
         Ui.Pump()
+        Dim seen = Ui.Answering(Sub()
+                                    parent.Close()
+                                    Ui.Pump()
+                                End Sub)
+        Assert.IsEmpty(seen)
         With Global.BELTARA.My.Settings
             Assert.AreEqual("", .LiveConnectionString)
             Assert.AreEqual("", .MyCompanyName)
@@ -294,6 +300,30 @@ Public Class ShellTests
             settings.Reset()
             parent.Dispose()
         End Try
+    End Sub
+
+    ' J1, J9: what the program saves (Remember Me, the Settings screen) is there at the next start, and
+    ' what it did not set keeps its default (each start an application domain on the program's config).
+    <Test>
+    Public Sub SavedSettingsAreThereAtTheNextStart()
+        Dim folder = TestContext.CurrentContext.TestDirectory
+        Dim read As Object = Nothing
+        For Each work In New CrossAppDomainDelegate() {AddressOf SaveTheViewer, AddressOf ReadTheSettings}
+            Dim start = AppDomain.CreateDomain("BELTARA.exe", Nothing, New AppDomainSetup With {.ApplicationBase = folder, .ConfigurationFile = Path.Combine(folder, "BELTARA.exe.config")})
+            start.DoCallBack(work)
+            read = start.GetData("read")
+            AppDomain.Unload(start)
+        Next
+        Assert.AreEqual({"COMPLEX (Multiple Items)", "GB"}, read)
+    End Sub
+
+    Private Shared Sub SaveTheViewer()
+        Global.BELTARA.My.Settings.DefaultBookingViewer = "COMPLEX (Multiple Items)"
+        Global.BELTARA.My.Settings.Save()
+    End Sub
+
+    Private Shared Sub ReadTheSettings()
+        AppDomain.CurrentDomain.SetData("read", New String() {Global.BELTARA.My.Settings.DefaultBookingViewer, Global.BELTARA.My.Settings.MyCountryCustomsCode})
     End Sub
 
     ' J10: weeks start on the FirstDayOfWeek setting (Monday by default).

@@ -36,6 +36,7 @@ Public Class TripsTests
     Public Sub OpensWithPeriodsCustomersAndTheVehicleGroups()
         Assert.AreEqual(10, Trips.cboPeriod.Items.Count)
         Assert.AreEqual("THIS WEEK", Trips.cboPeriod.Text)
+        Assert.AreEqual("ALL", Trips.CbDirection.Text)
         Dim sunday = Today.AddDays(1 - Weekday(Today, FirstDayOfWeek.Sunday))
         Assert.AreEqual({sunday, sunday.AddDays(6)}, {Trips.dtFromDate.Value.Date, Trips.dtToDate.Value.Date})
         Assert.IsFalse(Trips.dtFromDate.Enabled)
