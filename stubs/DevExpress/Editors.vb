@@ -124,7 +124,7 @@ Namespace DevExpress.XtraEditors
         Public Property FormBorderEffect As FormBorderEffect
 
         ''' <summary>A dialog that is never disposed is left alone by the finaliser: Mono's Dispose(False) would
-        ''' take the form from its owner and lay the owner out on the finaliser thread.</summary>
+        ''' unhook the form from its owner on the finaliser thread, away from the thread of the windows.</summary>
         Protected Overrides Sub Dispose(disposing As Boolean)
             If disposing Then MyBase.Dispose(disposing)
         End Sub
