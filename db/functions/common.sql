@@ -34,3 +34,24 @@ LANGUAGE sql STABLE AS $$
     WHERE m.group_key = groupkey AND m.is_current AND u.entry_current
     ORDER BY u.first_name, u.surname;
 $$;
+
+-- What the four DALRIVIO_Select_Deliveries_* procedures count (FDashboard): per deliver date from
+-- FromDate to ToDate (both included), the current loads of current bookings whose status is one of
+-- Statuses, or, when Statuses is NULL, every status but cancelled (5). Days without such loads
+-- have no row.
+DROP FUNCTION IF EXISTS dalrivio_delivery_counts CASCADE;
+CREATE FUNCTION dalrivio_delivery_counts(fromdate timestamp, todate timestamp, statuses integer[])
+RETURNS TABLE ("DeliverDate" date, "Count" integer)
+LANGUAGE sql STABLE AS $$
+    SELECT l.deliver_date, count(*)::integer
+    FROM loads l
+    JOIN booking_items i ON i.booking_item_key = l.booking_item_key
+    JOIN bookings b ON b.booking_key = i.booking_key
+    WHERE l.entry_current AND b.entry_current
+      AND (l.status_key = ANY (dalrivio_delivery_counts.statuses)
+           OR (dalrivio_delivery_counts.statuses IS NULL AND l.status_key <> 5))
+      AND l.deliver_date BETWEEN dalrivio_delivery_counts.fromdate::date
+                             AND dalrivio_delivery_counts.todate::date
+    GROUP BY l.deliver_date
+    ORDER BY l.deliver_date;
+$$;

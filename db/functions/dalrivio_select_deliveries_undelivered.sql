@@ -5,14 +5,5 @@ DROP FUNCTION IF EXISTS dalrivio_select_deliveries_undelivered CASCADE;
 CREATE FUNCTION dalrivio_select_deliveries_undelivered(fromdate timestamp, todate timestamp)
 RETURNS TABLE ("DeliverDate" date, "Count" integer)
 LANGUAGE sql STABLE AS $$
-    SELECT l.deliver_date, count(*)::integer
-    FROM loads l
-    JOIN booking_items i ON i.booking_item_key = l.booking_item_key
-    JOIN bookings b ON b.booking_key = i.booking_key
-    WHERE l.entry_current AND b.entry_current
-      AND l.status_key IN (2, 3)
-      AND l.deliver_date BETWEEN dalrivio_select_deliveries_undelivered.fromdate::date
-                             AND dalrivio_select_deliveries_undelivered.todate::date
-    GROUP BY l.deliver_date
-    ORDER BY l.deliver_date;
+    SELECT * FROM dalrivio_delivery_counts(fromdate, todate, ARRAY[2, 3]);
 $$;
