@@ -99,8 +99,9 @@ Public Class FBookingDocumentsAdd
         Catch ex As Exception
             Cursor.Current = Cursors.Default
             Dim A2utils As New ClsDALRIVIOUtilities
-            ' On failure the error is emailed instead, and the dialog stays open without setting
+            ' On failure the error is shown and emailed, and the dialog stays open without setting
             ' DialogResult.
+            MessageBox.Show("The document could not be added: " & ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
             A2utils.SendErrorEmail("Error copying Document to Azure: BtnSave_Click", FilePathAndName, TxtBookingKey.Text, My.Settings.FirstName & " " & My.Settings.LastName, ex.Message)
 
         End Try
