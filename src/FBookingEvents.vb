@@ -1,11 +1,15 @@
 Imports DevExpress.XtraEditors
 Public Class FBookingEvents
+    Private mEventsLoadFailed As Boolean = False
+
     Private Sub FBookingEvents_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         SelectEvents()
 
 
         ' An empty result or a failed query leaves the grid unbound, so RowCount is zero.
-        If GridView1.RowCount = 0 Then
+        If mEventsLoadFailed Then
+            Me.Close()
+        ElseIf GridView1.RowCount = 0 Then
             MessageBox.Show("No Events Found For this Booking", "Info", MessageBoxButtons.OK, MessageBoxIcon.Information)
             Me.Close()
         End If
@@ -43,7 +47,8 @@ Public Class FBookingEvents
             End If
 
         Catch ex As Exception
-
+            mEventsLoadFailed = True
+            MessageBox.Show("Unable to load events: " & ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
         Finally
             ' Restores the cursor even when the query throws.
             Cursor.Current = Cursors.Default
