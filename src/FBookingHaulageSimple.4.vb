@@ -163,7 +163,7 @@ Partial Public Class FBookingHaulageSimple
 
 
                 'ADD COST AND REVENUE IF BILLING RATE IS NOT ZERO
-                If TxtRate.Text <> "0" Then
+                If CDec(TxtRate.Text) <> 0 Then
                     Dim InsertParams4 As New DataTable
                     InsertParams4.Columns.Add("Name", System.Type.GetType("System.String"))
                     InsertParams4.Columns.Add("Value", System.Type.GetType("System.Object"))
