@@ -73,7 +73,7 @@ Public Class FBookingItemAdd
 
             PValues.Rows.Add("@BookingItemKey", BookingItemKey)
             PValues.Rows.Add("@Quantity", txtQuantity.EditValue)
-            PValues.Rows.Add("@PackageDescription", LookUpPackageDescription.GetColumnValue("PackageDescription"))
+            PValues.Rows.Add("@PackageDescription", LookUpPackageDescription.EditValue)
             PValues.Rows.Add("@GoodsDescription", txtDescription.EditValue)
             PValues.Rows.Add("@Marks", txtMarks.EditValue)
             PValues.Rows.Add("@HandlingInstructions", txtHandlingInstructions.EditValue)
@@ -128,9 +128,9 @@ Public Class FBookingItemAdd
             e.Cancel = True
         End If
 
-        ' Val reads the leading numeric part with '.' as the decimal point. For example, "12.5"
+        ' CDbl reads the value with the regional decimal separator. For example, "12.5"
         ' becomes "12.50".
-        txtDeck.Text = Format(Val(txtDeck.Text), "0.00")
+        txtDeck.Text = Format(CDbl(txtDeck.Text), "0.00")
 
         Dim Utils As New ClsDALRIVIOUtilities
         txtDeckVolume.Text = Utils.CalculateDeckChargeableKilos(txtDeck.Text)
@@ -149,7 +149,7 @@ Public Class FBookingItemAdd
             e.Cancel = True
         End If
 
-        txtCube.Text = Format(Val(txtCube.Text), "0.00")
+        txtCube.Text = Format(CDbl(txtCube.Text), "0.00")
 
         Dim Utils As New ClsDALRIVIOUtilities
         txtCubeVolume.Text = Utils.CalculateCubeChargeableKilos(txtCube.Text)
