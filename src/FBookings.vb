@@ -232,6 +232,7 @@ Public Class FBookings
                 NewForm.BookingKey = GridView1.GetFocusedRowCellValue("BookingKey")
                 NewForm.BookingType = 1
                 NewForm.ShowDialog()
+                NewForm.Dispose()
                 SelectBookings()
             Case Else
 
@@ -239,6 +240,7 @@ Public Class FBookings
                 NewForm.BookingKey = GridView1.GetFocusedRowCellValue("BookingKey")
                 NewForm.BookingType = 1
                 NewForm.ShowDialog()
+                NewForm.Dispose()
                 SelectBookings()
 
         End Select
@@ -346,6 +348,7 @@ Public Class FBookings
                 Dim NewForm = New FBookingHaulage
                 NewForm.BookingType = 1
                 NewForm.ShowDialog()
+                NewForm.Dispose()
                 SelectBookings()
 
             Case Else
@@ -353,6 +356,7 @@ Public Class FBookings
                 Dim NewForm = New FBookingHaulageSimple
                 NewForm.BookingType = 1
                 NewForm.ShowDialog()
+                NewForm.Dispose()
                 SelectBookings()
 
         End Select
@@ -368,6 +372,7 @@ Public Class FBookings
                 NewForm.BookingKey = GridView1.GetFocusedRowCellValue("BookingKey")
                 NewForm.BookingType = 2
                 NewForm.ShowDialog()
+                NewForm.Dispose()
                 SelectBookings()
             Case Else
 
@@ -375,6 +380,7 @@ Public Class FBookings
                 NewForm.BookingKey = GridView1.GetFocusedRowCellValue("BookingKey")
                 NewForm.BookingType = 2
                 NewForm.ShowDialog()
+                NewForm.Dispose()
                 SelectBookings()
 
         End Select
@@ -397,6 +403,7 @@ Public Class FBookings
         Dim SelectData As New clsDALRIVIOData
 
         StatusList = SelectData.SelectData(My.Settings.LiveConnectionString, "DALRIVIO_Select_Booking_Status", LoadInfo)
+        If StatusList.Rows.Count = 0 Then Exit Sub
 
         ' The status comes from the database, not from the grid row, so changes made since the
         ' list was loaded are seen. Rows(0) expects the query to return a row for the key.
@@ -612,6 +619,8 @@ Public Class FBookings
 
                 Else
 
+                    StatusLabel1.Text = "Total Bookings Showing = " & RecordCount
+                    Cursor.Current = Cursors.Default
                     MessageBox.Show("A Booking Reference must be a Number")
                     Exit Sub
 
@@ -718,6 +727,7 @@ Public Class FBookings
                 NewForm.BookingKey = GridView1.GetFocusedRowCellValue("BookingKey")
                 NewForm.BookingType = 2
                 NewForm.ShowDialog()
+                NewForm.Dispose()
                 SelectBookings()
 
             Case Else
@@ -726,6 +736,7 @@ Public Class FBookings
                 NewForm.BookingKey = GridView1.GetFocusedRowCellValue("BookingKey")
                 NewForm.BookingType = 2
                 NewForm.ShowDialog()
+                NewForm.Dispose()
                 SelectBookings()
 
         End Select
