@@ -33,7 +33,11 @@ Public Class FCostRevenue
 
     Private Sub BtnSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnSave.Click
         'make sure cost is negative
-        Dim NetAmount As Decimal = CDec(TxtAmount.Text)
+        Dim NetAmount As Decimal
+        If Not Decimal.TryParse(TxtAmount.Text, NetAmount) Then
+            MessageBox.Show("Please enter a valid amount.")
+            Exit Sub
+        End If
         If CboxCostRevenueType.EditValue = "COST" And NetAmount > 0 Then
             NetAmount = 0 - NetAmount
         End If
@@ -61,6 +65,7 @@ Public Class FCostRevenue
                 Result = data.InsertData(My.Settings.LiveConnectionString, "DALRIVIO_Insert_CostRevenue", paramaters)
             Catch ex As Exception
                 MessageBox.Show(ex.ToString)
+                Exit Sub
             End Try
         Else
             'Update cost/revenue
@@ -84,6 +89,7 @@ Public Class FCostRevenue
                 Result = data.UpdateData(My.Settings.LiveConnectionString, "DALRIVIO_Update_CostRevenue", paramaters)
             Catch ex As Exception
                 MessageBox.Show(ex.ToString)
+                Exit Sub
             End Try
         End If
         'set result and close
@@ -130,6 +136,7 @@ Public Class FCostRevenue
         If f.DialogResult = Windows.Forms.DialogResult.OK Then
             Call SelectDescriptions()
         End If
+        f.Dispose()
     End Sub
 
 #Region "Methods"
@@ -150,7 +157,11 @@ Public Class FCostRevenue
             Dim data As New clsDALRIVIOData
             SourceTable = data.SelectData(My.Settings.LiveConnectionString, "DALRIVIO_Select_Directory_List", paramaters)
         End If
-        ' On an empty result the previous list stays bound.
+        ' On an empty result the list and the selection are cleared.
+        If SourceTable.Rows.Count = 0 Then
+            LookUpCustomerSupplier.Properties.DataSource = Nothing
+            LookUpCustomerSupplier.EditValue = Nothing
+        End If
         If SourceTable.Rows.Count <> 0 Then
             LookUpCustomerSupplier.Properties.DataSource = SourceTable
             LookUpCustomerSupplier.Properties.DisplayMember = "Name"
