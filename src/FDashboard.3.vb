@@ -40,6 +40,8 @@ Partial Public Class FDashboard
             Next
 
         Catch ex As Exception
+            MessageBox.Show("Could not load delivered counts: " & ex.Message, "Error",
+            MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 
@@ -75,6 +77,8 @@ Partial Public Class FDashboard
                 If row.Item("DeliverDate") = DateAdd(DateInterval.Day, 6, FromDate) Then LblUnDelivered7.Text = row.Item("Count")
             Next
         Catch ex As Exception
+            MessageBox.Show("Could not load undelivered counts: " & ex.Message, "Error",
+            MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 
@@ -108,6 +112,8 @@ Partial Public Class FDashboard
                 If row.Item("DeliverDate") = DateAdd(DateInterval.Day, 6, FromDate) Then LblNwDeliveries7.Text = row.Item("Count")
             Next
         Catch ex As Exception
+            MessageBox.Show("Could not load next week's delivery counts: " & ex.Message, "Error",
+            MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 
@@ -141,6 +147,8 @@ Partial Public Class FDashboard
                 If row.Item("DeliverDate") = DateAdd(DateInterval.Day, 6, FromDate) Then LblNwUnAssigned7.Text = row.Item("Count")
             Next
         Catch ex As Exception
+            MessageBox.Show("Could not load next week's unassigned counts: " & ex.Message, "Error",
+            MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 
@@ -174,6 +182,8 @@ Partial Public Class FDashboard
                 If row.Item("DeliverDate") = DateAdd(DateInterval.Day, 6, FromDate) Then LbLNwDelivered7.Text = row.Item("Count")
             Next
         Catch ex As Exception
+            MessageBox.Show("Could not load next week's delivered counts: " & ex.Message, "Error",
+            MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 
@@ -206,6 +216,8 @@ Partial Public Class FDashboard
                 If row.Item("DeliverDate") = DateAdd(DateInterval.Day, 6, FromDate) Then LblNwUnDelivered7.Text = row.Item("Count")
             Next
         Catch ex As Exception
+            MessageBox.Show("Could not load next week's undelivered counts: " & ex.Message, "Error",
+            MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 
