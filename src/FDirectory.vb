@@ -94,7 +94,11 @@ Public Class FDirectory
 
     Private Sub MnuAddDirectoryEntry_Click(sender As Object, e As EventArgs) Handles MnuAddDirectoryEntry.Click
         Dim frmNewEntry As New FDirectoryEntry
+        frmNewEntry.EditMode = 1
         frmNewEntry.ShowDialog()
+        If frmNewEntry.DialogResult = System.Windows.Forms.DialogResult.OK Then
+            SelectDirectoryList()
+        End If
         frmNewEntry.Dispose()
     End Sub
     Private Sub MnuEditDirectoryEntry_Click(sender As Object, e As EventArgs) Handles MnuEditDirectoryEntry.Click
@@ -125,15 +129,15 @@ Public Class FDirectory
         If EditMode = 3 Then
             ' These fields are filled only in mode 3, just before the form closes with OK.
             SelectedDirectoryKey = GridView1.GetFocusedRowCellValue("DirectoryKey")
-            SelectedDirectoryName = GridView1.GetFocusedRowCellValue("Name")
-            SelectedDirectoryAddress1 = GridView1.GetFocusedRowCellValue("Address1")
-            SelectedDirectoryAddress2 = GridView1.GetFocusedRowCellValue("Address2")
-            SelectedDirectoryAddress3 = GridView1.GetFocusedRowCellValue("Address3")
-            SelectedDirectoryTown = GridView1.GetFocusedRowCellValue("Town")
-            SelectedDirectoryCounty = GridView1.GetFocusedRowCellValue("County")
-            SelectedDirectoryPostcode = GridView1.GetFocusedRowCellValue("Postcode")
-            SelectedDirectoryCountry = GridView1.GetFocusedRowCellValue("Country")
-            SelectedDirectoryTelephone = GridView1.GetFocusedRowCellValue("Telephone")
+            SelectedDirectoryName = Convert.ToString(GridView1.GetFocusedRowCellValue("Name"))
+            SelectedDirectoryAddress1 = Convert.ToString(GridView1.GetFocusedRowCellValue("Address1"))
+            SelectedDirectoryAddress2 = Convert.ToString(GridView1.GetFocusedRowCellValue("Address2"))
+            SelectedDirectoryAddress3 = Convert.ToString(GridView1.GetFocusedRowCellValue("Address3"))
+            SelectedDirectoryTown = Convert.ToString(GridView1.GetFocusedRowCellValue("Town"))
+            SelectedDirectoryCounty = Convert.ToString(GridView1.GetFocusedRowCellValue("County"))
+            SelectedDirectoryPostcode = Convert.ToString(GridView1.GetFocusedRowCellValue("Postcode"))
+            SelectedDirectoryCountry = Convert.ToString(GridView1.GetFocusedRowCellValue("Country"))
+            SelectedDirectoryTelephone = Convert.ToString(GridView1.GetFocusedRowCellValue("Telephone"))
             Me.DialogResult = System.Windows.Forms.DialogResult.OK
             Me.Close()
         End If
