@@ -302,13 +302,12 @@ Partial Public Class FFinancial
 
         CustomerTotalRevenuePara.Columns.Add("Name", GetType(System.String))
         CustomerTotalRevenuePara.Columns.Add("Value", GetType(Object))
-        ' The cut keeps the first ten characters of the date text and adds midnight, so it only
-        ' drops the time when the short date is exactly ten characters, as in dd/MM/yyyy. For
+        ' The time part is dropped so the start bound is midnight of the from date. For
         ' example 05/03/2024 14:22:10 becomes 05/03/2024 00:00:00.
-        CustomerTotalRevenuePara.Rows.Add("@FromDate", CDate(Strings.Left(CStr(DtFromDate.Value), 10) & " 00:00:00"))
+        CustomerTotalRevenuePara.Rows.Add("@FromDate", DtFromDate.Value.Date)
         ' The end bound is pushed to the last second of the day so rows later on the end date are
         ' still counted.
-        CustomerTotalRevenuePara.Rows.Add("@ToDate", CDate(Strings.Left(CStr(DtToDate.Value), 10) & " 23:59:59"))
+        CustomerTotalRevenuePara.Rows.Add("@ToDate", DtToDate.Value.Date.Add(New TimeSpan(23, 59, 59)))
         Dim dsCustomerTotalRevenue As New clsDALRIVIOData
         SelectCustomerTotalRevenue = dsCustomerTotalRevenue.SelectData(My.Settings.LiveConnectionString, "DALRIVIO_Reports_TotalRevenue_ByCustomer", CustomerTotalRevenuePara)
         GcTotalRevenue.DataSource = SelectCustomerTotalRevenue
@@ -322,8 +321,8 @@ Partial Public Class FFinancial
         SupplierTotalCostsPara.Columns.Add("Value", GetType(Object))
         ' These bounds are built the same way as the revenue ones so both grids cover an identical
         ' range.
-        SupplierTotalCostsPara.Rows.Add("@FromDate", CDate(Strings.Left(CStr(DtFromDate.Value), 10) & " 00:00:00"))
-        SupplierTotalCostsPara.Rows.Add("@ToDate", CDate(Strings.Left(CStr(DtToDate.Value), 10) & " 23:59:59"))
+        SupplierTotalCostsPara.Rows.Add("@FromDate", DtFromDate.Value.Date)
+        SupplierTotalCostsPara.Rows.Add("@ToDate", DtToDate.Value.Date.Add(New TimeSpan(23, 59, 59)))
         Dim dsSupplierTotalCosts As New clsDALRIVIOData
         SelectSupplierTotalCosts = dsSupplierTotalCosts.SelectData(My.Settings.LiveConnectionString, "DALRIVIO_Reports_TotalCosts_BySupplier", SupplierTotalCostsPara)
         GcTotalCosts.DataSource = SelectSupplierTotalCosts
