@@ -92,6 +92,7 @@ Public Class FInvoicing
     Private Sub BtnRefresh_Click(sender As Object, e As EventArgs) Handles BtnGetCompletedBookings.Click
 
         SelectCompletedBookings()
+        BtnMarkAsInvoiced.Enabled = False
 
         ' Print and export stay disabled until a query has returned rows.
         If GridView1.RowCount <> 0 Then
@@ -115,6 +116,8 @@ Public Class FInvoicing
         Dim printTool As New ReportPrintTool(R, False)
         printTool.PrinterSettings.Copies = 1
         printTool.Print()
+        printTool.Dispose()
+        R.Dispose()
 
         ' Marking is unlocked only after the list has been printed or previewed, giving the 1-2-3
         ' order.
@@ -169,8 +172,12 @@ Public Class FInvoicing
 
         Dim Items As Integer = 0
 
-        ' Marks every row of the last loaded table, not just selected rows. The button is only
-        ' enabled after print or export, which needs a non-empty grid.
+        ' Marks every row of the last loaded table, not just selected rows. The button is
+        ' enabled after print or export, but a later reload may leave no table.
+        If dtCompletedBookings Is Nothing Then
+            BtnMarkAsInvoiced.Enabled = False
+            Exit Sub
+        End If
         For Each row As DataRow In dtCompletedBookings.Rows
 
             ' Counts rows attempted, including any whose calls threw.
