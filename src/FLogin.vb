@@ -90,7 +90,7 @@ Public Class FLogin
             End If
 
             ' Assign the Icon
-            Dim rkUninstall As RegistryKey = Microsoft.Win32.Registry.CurrentUser.OpenSubKey("Software\Microsoft\Windows\CurrentVersion\Uninstall")
+            Using rkUninstall As RegistryKey = Microsoft.Win32.Registry.CurrentUser.OpenSubKey("Software\Microsoft\Windows\CurrentVersion\Uninstall")
 
             Dim appKey As RegistryKey
             Dim displayName As Object
@@ -98,14 +98,17 @@ Public Class FLogin
             For Each s As String In names
 
                 appKey = rkUninstall.OpenSubKey(s, True)
-                displayName = appKey.GetValue("DisplayName")
+                Using appKey
+                    displayName = appKey.GetValue("DisplayName")
 
-                If displayName IsNot Nothing AndAlso displayName.ToString() = sAppEntryNameInProgramsAndFeatures Then
-                    appKey.SetValue("DisplayIcon", sCurrentAppIconPath)
-                    Return True
-                End If
+                    If displayName IsNot Nothing AndAlso displayName.ToString() = sAppEntryNameInProgramsAndFeatures Then
+                        appKey.SetValue("DisplayIcon", sCurrentAppIconPath)
+                        Return True
+                    End If
+                End Using
 
             Next
+            End Using
 
         Catch ex As Exception
             Return False
@@ -155,6 +158,7 @@ Public Class FLogin
             Else
                 Exit Sub
             End If
+            Exit Sub
         End If
 
         ' Test the Password against the Email address held in the Database
@@ -286,6 +290,18 @@ Public Class FLogin
 
                     cd = New clsDALRIVIOData
                     dt = cd.SelectData(My.Settings.LiveConnectionString, "DALRIVIO_Select_User_List", dt)
+
+                    If dt.Rows.Count = 0 Then
+                        ' User does not Exist
+                        Cursor.Current = Cursors.Default
+                        MessageBox.Show("Cannot Find an Account for this Email! - Please Retry")
+                        Retries += 1
+                        If Retries > 3 Then
+                            MyUtilities.TerminateApp()
+                            Application.Exit()
+                        End If
+                        Exit Sub
+                    End If
 
                     MyUserID = dt.Rows(0)("UserKey")
 
