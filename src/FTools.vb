@@ -413,7 +413,7 @@ Public Class FTools
         Dim sb As New StringBuilder
         Dim list As String() = Nothing
         Try
-            Dim client = New Rebex.Net.Ftp()
+            Using client = New Rebex.Net.Ftp()
             AddHandler client.CommandSent, AddressOf Client_CommandSent
             AddHandler client.ResponseRead, AddressOf Client_ResponseRead
             client.Connect(FTPServer)
@@ -424,6 +424,7 @@ Public Class FTools
 
             client.Disconnect()
             Return list
+            End Using
         Catch ex As Exception
             Return list
         End Try
@@ -432,7 +433,7 @@ Public Class FTools
     ''' Unlike the list call, exceptions here reach the caller.
     ''' </summary>
     Private Sub DownloadFTPXMLFile(ByVal FromFileName As String, ByVal TofileName As String)
-        Dim client = New Rebex.Net.Ftp()
+        Using client = New Rebex.Net.Ftp()
         client.Connect(FTPServer)
         client.Login(FTPUser, FTPPassword)
         client.ChangeDirectory(RemoteFTPDirectory)
@@ -440,14 +441,16 @@ Public Class FTools
         client.TransferType = FtpTransferType.Binary
         client.GetFile(FromFileName, TofileName)
         client.Disconnect()
+        End Using
     End Sub
     Private Sub DeleteFTPXMLFile(ByVal FileName As String)
-        Dim client = New Rebex.Net.Ftp()
+        Using client = New Rebex.Net.Ftp()
         client.Connect(FTPServer)
         client.Login(FTPUser, FTPPassword)
         client.ChangeDirectory(RemoteFTPDirectory)
         client.DeleteFile(FileName)
         client.Disconnect()
+        End Using
     End Sub
     ''' <summary>
     ''' Logs in with a private key file and its passphrase. On failure it shows the full exception
@@ -465,7 +468,7 @@ Public Class FTools
         Try
 
             Dim key1 As New Rebex.Net.SshPrivateKey(KeyLocation, PassWord)
-            Dim client = New Rebex.Net.Sftp()
+            Using client = New Rebex.Net.Sftp()
             ' Port is a string, and VB converts it to Integer implicitly.
             client.Connect(FTPServer, Port)
             client.Login(UserName, key1)
@@ -475,6 +478,7 @@ Public Class FTools
 
             client.Disconnect()
             Return list
+            End Using
         Catch ex As Exception
             XtraMessageBox.Show(ex.ToString)
 
@@ -494,7 +498,7 @@ Public Class FTools
         Try
 
             Dim key1 As New Rebex.Net.SshPrivateKey(KeyLocation, PassWord)
-            Dim client = New Rebex.Net.Sftp()
+            Using client = New Rebex.Net.Sftp()
             client.Connect(FTPServer, Port)
             client.Login(UserName, key1)
 
@@ -504,6 +508,7 @@ Public Class FTools
             fileitems = client.GetList("/_edis/incoming")
 
             Return fileitems
+            End Using
         Catch ex As Exception
             XtraMessageBox.Show(ex.ToString)
             Return fileitems
