@@ -22,6 +22,7 @@ Partial Public Class FTrips
         If info.Node IsNot Nothing Then
 
             tl.BeginUnboundLoad()
+            Try
             ' Clearing the children first means a repeat double-click rebuilds the list instead of
             ' appending duplicates.
             info.Node.Nodes.Clear()
@@ -280,8 +281,11 @@ Partial Public Class FTrips
                     End Try
 
             End Select
+            Finally
             ' Pairs with BeginUnboundLoad; both run only when a node was hit.
             tl.EndUnboundLoad()
+            Cursor.Current = Cursors.Default
+            End Try
         End If
 
         ' Restores the cursor set at the start, including when the click missed every node.
