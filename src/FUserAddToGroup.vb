@@ -7,9 +7,11 @@ Public Class FUserAddToGroup
     Private Sub FUserAddToGroup_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         SelectGroups()
         ' Binding the grid focuses its first row, which fills the group boxes; clearing the
-        ' selection and name keeps a group from looking chosen before the operator picks one.
+        ' focus, selection, name and key keeps a group from being chosen before the operator picks one.
         GridView3.ClearSelection()
+        GridView3.FocusedRowHandle = DevExpress.XtraGrid.GridControl.InvalidRowHandle
         TxtGroupName.Text = ""
+        TxtGroupKey.Text = ""
     End Sub
 
     Private Sub btnCancel_Click(sender As Object, e As EventArgs) Handles btnCancel.Click
@@ -21,7 +23,11 @@ Public Class FUserAddToGroup
     ''' </summary>
     Private Sub btnSave_Click(sender As Object, e As EventArgs) Handles btnSave.Click
         'Add User to Group
-        Dim GroupKey As Integer = CInt(TxtGroupKey.Text)
+        Dim GroupKey As Integer
+        If Not Integer.TryParse(TxtGroupKey.Text, GroupKey) Then
+            MessageBox.Show("Please select a group.", "Info", MessageBoxButtons.OK, MessageBoxIcon.Information)
+            Return
+        End If
 
 
         Dim LocalTable As New DataTable

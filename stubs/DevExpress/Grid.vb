@@ -40,7 +40,7 @@ Namespace DevExpress.XtraGrid
     Public Class GridControl
         Inherits DataGridView
 
-        Friend Const InvalidRowHandle As Integer = Integer.MinValue
+        Public Const InvalidRowHandle As Integer = Integer.MinValue
         Private _mainView As BaseView
         Private _source As Object
         ' Mono's grid clears its selection in Dispose before Control.Disposing is set.
@@ -662,6 +662,8 @@ Namespace DevExpress.XtraGrid.Views.Grid
 
         Private ReadOnly _map As New Dictionary(Of GridColumn, DataGridViewColumn)
         Private _lastFocused As Integer = GridControl.InvalidRowHandle
+        ' Set when the program focuses InvalidRowHandle: no row is focused until a row is clicked or set.
+        Private _noFocus As Boolean
         Private _syncing As Boolean
         ' While rows are grouped: the data rows in group order (a data row's handle is its index here),
         ' the groups (group i has handle -(i + 1)) and the top-level groups. Nothing when not grouped.
@@ -757,6 +759,7 @@ Namespace DevExpress.XtraGrid.Views.Grid
         ''' rows and data rows that the view adds to the grid itself.</summary>
         Friend Sub Bind()
             If Grid Is Nothing Then Return
+            _noFocus = False
             If BoundTable() IsNot Nothing AndAlso Columns.Any(Function(c) c.GroupIndex >= 0) Then
                 _groups = New List(Of GroupRow) : _topGroups = Nothing
                 Grid.BoundSource = Nothing
@@ -954,20 +957,24 @@ Namespace DevExpress.XtraGrid.Views.Grid
             Return -1
         End Function
 
-        ''' <summary>The focused row: the current row of the grid, or the first row when none is current.</summary>
+        ''' <summary>The focused row: the current row of the grid, or the first row when none is current; none once
+        ''' InvalidRowHandle is set, until a row is set or clicked.</summary>
         Public Property FocusedRowHandle As Integer
             Get
-                If Grid Is Nothing OrElse Grid.Rows.Count = 0 Then Return GridControl.InvalidRowHandle
+                If _noFocus OrElse Grid Is Nothing OrElse Grid.Rows.Count = 0 Then Return GridControl.InvalidRowHandle
                 Dim r = Grid.CurrentCellAddress.Y
                 Return HandleAt(If(r >= 0 AndAlso r < Grid.Rows.Count, r, 0))
             End Get
             Set(value As Integer)
+                _noFocus = value = GridControl.InvalidRowHandle
+                If _noFocus Then Grid?.ClearSelection() : Grid_CurrentCellChanged(Me, EventArgs.Empty) : Return
                 Dim index = IndexOf(value)
                 If index < 0 Then Return
                 Dim cell = Grid.Rows(index).Cells.Cast(Of DataGridViewCell)().FirstOrDefault(Function(c) c.Visible)
                 If cell IsNot Nothing Then Grid.CurrentCell = cell
                 If Not Grid.MultiSelect Then Grid.ClearSelection()
                 Grid.Rows(index).Selected = True
+                Grid_CurrentCellChanged(Me, EventArgs.Empty)
             End Set
         End Property
 
@@ -1464,9 +1471,11 @@ Namespace DevExpress.XtraGrid.Views.Grid
 
         ''' <summary>A right click on a row focuses it first (so a context menu acts on that row).</summary>
         Private Sub Grid_MouseDown(sender As Object, e As MouseEventArgs)
+            Dim h = Grid.HitTest(e.X, e.Y)
             If e.Button = MouseButtons.Right Then
-                Dim h = Grid.HitTest(e.X, e.Y)
                 If h.RowIndex >= 0 AndAlso Not Grid.Rows(h.RowIndex).Selected Then FocusedRowHandle = HandleAt(h.RowIndex)
+            ElseIf _noFocus AndAlso h.RowIndex >= 0 Then
+                FocusedRowHandle = HandleAt(h.RowIndex)
             End If
             RaiseEvent MouseDown(Me, e)
         End Sub
