@@ -349,6 +349,15 @@ Public Class FUsers
     End Sub
 
     Private Sub TsmMakeInactive_Click(sender As Object, e As EventArgs) Handles TsmMakeInactive.Click
+        '______________________________________
+        'User Authorisation check
+        Dim iMyId As Integer = My.Settings.MyUserID
+        Dim clsUtility As New ClsDALRIVIOUtilities
+        If Not clsUtility.AuthoriseUser(iMyId, 2) Then ' ADMIN (INT) ACCESS SECURITY LEVEL
+            MessageBox.Show("You are not authorised to make this change - please contact an Administrator, Account Admin or Manager!", "Info", MessageBoxButtons.OK, MessageBoxIcon.Information)
+            Exit Sub
+        End If
+
         Cursor.Current = Cursors.WaitCursor
 
         Dim iCount As Integer = 0
@@ -397,6 +406,15 @@ Public Class FUsers
     End Sub
 
     Private Sub TsmMakeActive_Click(sender As Object, e As EventArgs) Handles TsmMakeActive.Click
+        '______________________________________
+        'User Authorisation check
+        Dim iMyId As Integer = My.Settings.MyUserID
+        Dim clsUtility As New ClsDALRIVIOUtilities
+        If Not clsUtility.AuthoriseUser(iMyId, 2) Then ' ADMIN (INT) ACCESS SECURITY LEVEL
+            MessageBox.Show("You are not authorised to make this change - please contact an Administrator, Account Admin or Manager!", "Info", MessageBoxButtons.OK, MessageBoxIcon.Information)
+            Exit Sub
+        End If
+
         Cursor.Current = Cursors.WaitCursor
 
         Dim iCount As Integer = 0
