@@ -53,9 +53,11 @@ Public Class FVehicleAssign
         Dim DT1 As DataTable
         DT1 = LPSCData.SelectData(My.Settings.LiveConnectionString, "DALRIVIO_Select_Vehicles_List", DT)
 
-        ' Assumes the vehicle query returns at least one row. The driver name only shows if it
+        ' The driver is only set when the vehicle query returns a row. The driver name only shows if it
         ' matches a FullName in the driver list, because that list keys on FullName.
-        LookUpDriver.EditValue = DT1.Rows(0)("DriverName")
+        If DT1.Rows.Count <> 0 Then
+            LookUpDriver.EditValue = DT1.Rows(0)("DriverName")
+        End If
         LookUpDriver.Enabled = True
 
     End Sub
