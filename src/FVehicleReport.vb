@@ -99,9 +99,9 @@ Public Class FVehicleReport
         If cboPeriod.SelectedIndex = 5 Then ' This Month
             Dim xMonth As Integer = Month(Today)
             Dim xLastDayOfMonth As Integer = DateTime.DaysInMonth(Year(Today), Month(Today))
-            ' The string is read with the current culture, so this needs a day-first date format.
-            DateTimePicker1.Value = "1/" & xMonth & "/" & Year(Today)
-            DateTimePicker2.Value = xLastDayOfMonth & "/" & xMonth & "/" & Year(Today)
+            ' The dates are built from their parts, so they do not depend on the culture's date format.
+            DateTimePicker1.Value = New Date(Year(Today), xMonth, 1)
+            DateTimePicker2.Value = New Date(Year(Today), xMonth, xLastDayOfMonth)
             DateTimePicker1.Enabled = False
             DateTimePicker2.Enabled = False
         End If
@@ -117,8 +117,8 @@ Public Class FVehicleReport
             End If
 
             Dim xLastDayOfMonth As Integer = DateTime.DaysInMonth(Year(Today), xMonth - 1)
-            DateTimePicker1.Value = "1/" & xMonth - 1 & "/" & xYear
-            DateTimePicker2.Value = xLastDayOfMonth & "/" & xMonth - 1 & "/" & xYear
+            DateTimePicker1.Value = New Date(xYear, xMonth - 1, 1)
+            DateTimePicker2.Value = New Date(xYear, xMonth - 1, xLastDayOfMonth)
             DateTimePicker1.Enabled = False
             DateTimePicker2.Enabled = False
         End If
