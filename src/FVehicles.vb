@@ -66,6 +66,7 @@ Public Class FVehicles
         ' Row handles are positional, so once SelectVehicles rebinds the grid this handle points
         ' at whatever row now sits there. The field values below come from the focused row, not
         ' from this one.
+        If GridView1.GetSelectedRows().Length = 0 Then Exit Sub
         rowIndex = GridView1.GetSelectedRows()(0)
 
         Dim FVehicle As New FVehicle
@@ -187,6 +188,7 @@ Public Class FVehicles
 
             ' Mark as handled to prevent default group panel drawing
             e.Handled = True
+            img.Dispose()
         End If
     End Sub
 
@@ -218,6 +220,7 @@ Public Class FVehicles
 
     Private Sub GridView1_DoubleClick(sender As Object, e As EventArgs) Handles GridView1.DoubleClick
         Dim rowIndex As Integer
+        If GridView1.GetSelectedRows().Length = 0 Then Exit Sub
         rowIndex = GridView1.GetSelectedRows()(0)
 
         Dim FVehicle As New FVehicle
