@@ -13,9 +13,10 @@ Public Class RateCalculator
 
         ' Spaces are stripped and letters upper-cased so that "dn41 8dd" and "DN418DD" match the
         ' fixed-price postcodes and the lookups below.
-        Dim CollectPostcode_ = CollectPostcode.Replace(" ", "").ToUpper()
-        Dim DeliverPostcode_ = DeliverPostcode.Replace(" ", "").ToUpper()
+        Dim CollectPostcode_ = If(CollectPostcode, "").Replace(" ", "").ToUpper()
+        Dim DeliverPostcode_ = If(DeliverPostcode, "").Replace(" ", "").ToUpper()
 
+        Rate = 0
         'add in Hazardous costs
         If Hazardous = 1 Then
             ' The surcharge is set before any branch. The fixed-price branches overwrite Rate, so
@@ -69,6 +70,7 @@ Public Class RateCalculator
             End If
 
 
+            Try
             SqlConn.Open()
             Dim SqlCmd1 As SqlCommand = SqlConn.CreateCommand()
 
@@ -81,7 +83,6 @@ Public Class RateCalculator
 
             Dim weightIdResult As Object = SqlCmd1.ExecuteScalar()
 
-            Try
                 ' With no row, CInt(Nothing) gives 0, which is rejected below. A DBNull throws and
                 ' its message is returned.
                 WeightID = CInt(weightIdResult)
