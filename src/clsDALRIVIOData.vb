@@ -38,6 +38,8 @@ Public Class clsDALRIVIOData
 
         Catch ex As Exception
             Throw (ex)
+        Finally
+            connection.Dispose()
         End Try
 
     End Function
@@ -74,6 +76,8 @@ Public Class clsDALRIVIOData
 
         Catch ex As Exception
             Throw (ex)
+        Finally
+            connection.Dispose()
         End Try
 
     End Function
@@ -122,6 +126,8 @@ Public Class clsDALRIVIOData
 
         Catch ex As Exception
             Throw (ex)
+        Finally
+            connection.Dispose()
         End Try
 
     End Function
