@@ -102,7 +102,8 @@ Partial Public Class FDashboard
             Next
 
         Catch ex As Exception
-
+            MessageBox.Show("Could not load last week's delivery counts: " & ex.Message, "Error",
+            MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
     ''' <summary>
@@ -143,7 +144,8 @@ Partial Public Class FDashboard
             Next
 
         Catch ex As Exception
-
+            MessageBox.Show("Could not load last week's unassigned counts: " & ex.Message, "Error",
+            MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 
@@ -182,7 +184,8 @@ Partial Public Class FDashboard
             Next
 
         Catch ex As Exception
-
+            MessageBox.Show("Could not load last week's delivered counts: " & ex.Message, "Error",
+            MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 
@@ -221,6 +224,8 @@ Partial Public Class FDashboard
             Next
 
         Catch ex As Exception
+            MessageBox.Show("Could not load last week's undelivered counts: " & ex.Message, "Error",
+            MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 
@@ -263,7 +268,8 @@ Partial Public Class FDashboard
             Next
 
         Catch ex As Exception
-
+            MessageBox.Show("Could not load delivery counts: " & ex.Message, "Error",
+            MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 
@@ -303,7 +309,8 @@ Partial Public Class FDashboard
             Next
 
         Catch ex As Exception
-
+            MessageBox.Show("Could not load unassigned counts: " & ex.Message, "Error",
+            MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 
