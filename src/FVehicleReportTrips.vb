@@ -361,6 +361,7 @@ Public Class FVehicleReportTrips
           MessageBoxButtons.OK, MessageBoxIcon.Information)
             Exit Sub
         End If
+        If GridView1.GetSelectedRows().Length = 0 Then Exit Sub
         Dim RowToDelete As Integer = GridView1.GetSelectedRows()(0)
 
         Message = "You are about to delete Trip " & TripKey & vbNewLine & "Do you wish to continue?"
