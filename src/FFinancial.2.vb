@@ -267,10 +267,10 @@ Partial Public Class FFinancial
         If LookUpCustomer.EditValue <> "ALL" Then
             sParam.Rows.Add("@CustomerKey", LookUpCustomer.GetColumnValue("DirectoryKey"))
         End If
-        ' This keeps the first 10 characters of the date's text form, dropping any time of day.
-        ' The range then runs from the start of the From day to the last second of the To day.
-        sParam.Rows.Add("@FromDate", CDate(Strings.Left(DeRevenueFrom.EditValue, 10) & " 00:00:00"))
-        sParam.Rows.Add("@ToDate", CDate(Strings.Left(DeRevenueTo.EditValue, 10) & " 23:59:59"))
+        ' The time of day is dropped, so the range runs from the start of the From day to the
+        ' last second of the To day.
+        sParam.Rows.Add("@FromDate", CDate(DeRevenueFrom.EditValue).Date)
+        sParam.Rows.Add("@ToDate", CDate(DeRevenueTo.EditValue).Date.Add(New TimeSpan(23, 59, 59)))
 
         Dim oData As New clsDALRIVIOData
         Dim results As DataTable = oData.SelectData(My.Settings.LiveConnectionString, "DALRIVIO_Reports_CustomerRevenue", sParam)
@@ -327,8 +327,8 @@ Partial Public Class FFinancial
         If LookUpVehicles.EditValue <> "ALL" Then
             sParam.Rows.Add("@VehicleKey", LookUpVehicles.GetColumnValue("VehicleKey"))
         End If
-        sParam.Rows.Add("@FromDate", CDate(Strings.Left(DtFrom.EditValue, 10) & " 00:00:00"))
-        sParam.Rows.Add("@ToDate", CDate(Strings.Left(DtTo.EditValue, 10) & " 23:59:59"))
+        sParam.Rows.Add("@FromDate", CDate(DtFrom.EditValue).Date)
+        sParam.Rows.Add("@ToDate", CDate(DtTo.EditValue).Date.Add(New TimeSpan(23, 59, 59)))
 
         Dim oData As New clsDALRIVIOData
         Dim results As DataTable = oData.SelectData(My.Settings.LiveConnectionString, "DALRIVIO_Reports_VehicleRevenue_V2", sParam)
