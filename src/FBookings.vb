@@ -139,10 +139,9 @@ Public Class FBookings
             Dim DaysInMonth As Integer
             ThisMonth = Month(Today)
             DaysInMonth = Date.DaysInMonth(Year(Today), Month(Today))
-            ' The text is built day first and read by CDate under the current culture. The day and
-            ' month land correctly only where dates are written day/month/year.
-            DtFromDate.Value = CDate("1/" & ThisMonth & "/" & Year(Today))
-            DtToDate.Value = CDate(DaysInMonth & "/" & ThisMonth & "/" & Year(Today))
+            ' The dates are built from their parts, so they do not depend on the culture's date format.
+            DtFromDate.Value = New Date(Year(Today), ThisMonth, 1)
+            DtToDate.Value = New Date(Year(Today), ThisMonth, DaysInMonth)
             DtFromDate.Enabled = False
             DtToDate.Enabled = False
 
@@ -161,8 +160,8 @@ Public Class FBookings
             ' Year(Today) differs from ThisYear only when the month is December, and December
             ' always has 31 days, so the day count comes out the same either way.
             DaysInMonth = Date.DaysInMonth(Year(Today), ThisMonth - 1)
-            DtFromDate.Value = CDate("1/" & ThisMonth - 1 & "/" & ThisYear)
-            DtToDate.Value = CDate(DaysInMonth & "/" & ThisMonth - 1 & "/" & ThisYear)
+            DtFromDate.Value = New Date(ThisYear, ThisMonth - 1, 1)
+            DtToDate.Value = New Date(ThisYear, ThisMonth - 1, DaysInMonth)
             DtFromDate.Enabled = False
             DtToDate.Enabled = False
 

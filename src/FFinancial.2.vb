@@ -81,10 +81,9 @@ Partial Public Class FFinancial
         If cboPeriod.SelectedIndex = 5 Then '("This Month")
             intMonth = DateAndTime.Month(Today)
             intDays_Of_Month = Date.DaysInMonth(Year(Today), Month(Today))
-            ' The text is built in day/month/year order, so this relies on CDate reading dates in
-            ' that order.
-            DtFromDate.Value = CDate("1" & "/" & intMonth & "/" & Year(Today))
-            DtToDate.Value = CDate(intDays_Of_Month & "/" & intMonth & "/" & Year(Today))
+            ' The dates are built from their parts, so they do not depend on the culture's date format.
+            DtFromDate.Value = New Date(Year(Today), intMonth, 1)
+            DtToDate.Value = New Date(Year(Today), intMonth, intDays_Of_Month)
 
             DtFromDate.Enabled = False
             DtToDate.Enabled = False
@@ -105,8 +104,8 @@ Partial Public Class FFinancial
             ' This uses the current year even when the month belongs to last year. That only
             ' happens for December, which always has 31 days.
             intDays_Of_Month = Date.DaysInMonth(Year(Today), intMonth - 1)
-            DtFromDate.Value = CDate("1" & "/" & intMonth - 1 & "/" & intYear)
-            DtToDate.Value = CDate(intDays_Of_Month & "/" & intMonth - 1 & "/" & intYear)
+            DtFromDate.Value = New Date(intYear, intMonth - 1, 1)
+            DtToDate.Value = New Date(intYear, intMonth - 1, intDays_Of_Month)
 
             DtFromDate.Enabled = False
             DtToDate.Enabled = False

@@ -113,10 +113,9 @@ Public Class FTools
         If cboPeriod.SelectedIndex = 5 Then
             intMonth = Month(Today)
             intDaysInMonth = Date.DaysInMonth(Year(Today), Month(Today))
-            ' The string is converted to a date with the current culture, so it reads as
-            ' day/month/year only where that culture puts the day first.
-            DtFromDate.Value = "1/" & intMonth & "/" & Year(Today)
-            DtToDate.Value = intDaysInMonth & "/" & intMonth & "/" & Year(Today)
+            ' The dates are built from their parts, so they do not depend on the culture's date format.
+            DtFromDate.Value = New Date(Year(Today), intMonth, 1)
+            DtToDate.Value = New Date(Year(Today), intMonth, intDaysInMonth)
 
             DtFromDate.Enabled = False
             DtToDate.Enabled = False
@@ -132,8 +131,8 @@ Public Class FTools
             End If
             intDaysInMonth = Date.DaysInMonth(Year(Today), intMonth - 1)
 
-            DtFromDate.Value = "1/" & intMonth - 1 & "/" & intYear
-            DtToDate.Value = intDaysInMonth & "/" & intMonth - 1 & "/" & intYear
+            DtFromDate.Value = New Date(intYear, intMonth - 1, 1)
+            DtToDate.Value = New Date(intYear, intMonth - 1, intDaysInMonth)
 
             DtFromDate.Enabled = False
             DtToDate.Enabled = False

@@ -114,13 +114,13 @@ Partial Public Class FTrips
                 dtFromDate.Value = DateAdd(DateInterval.Day, ThisDOW + 7, Today)
                 dtToDate.Value = DateAdd(DateInterval.Day, ThisDOW + 13, Today)
             Case 5 'THIS MONTH
-                ' Built day first, as FBookings does: right where dates are written day/month/year.
-                dtFromDate.Value = CDate("1/" & ThisMonth & "/" & ThisYear)
-                dtToDate.Value = CDate(Date.DaysInMonth(ThisYear, ThisMonth) & "/" & ThisMonth & "/" & ThisYear)
+                ' Built from their parts, as FBookings does, so the culture's date format does not matter.
+                dtFromDate.Value = New Date(ThisYear, ThisMonth, 1)
+                dtToDate.Value = New Date(ThisYear, ThisMonth, Date.DaysInMonth(ThisYear, ThisMonth))
             Case 6 'LAST MONTH
                 If ThisMonth = 1 Then ThisMonth = 13 : ThisYear = ThisYear - 1
-                dtFromDate.Value = CDate("1/" & ThisMonth - 1 & "/" & ThisYear)
-                dtToDate.Value = CDate(Date.DaysInMonth(ThisYear, ThisMonth - 1) & "/" & ThisMonth - 1 & "/" & ThisYear)
+                dtFromDate.Value = New Date(ThisYear, ThisMonth - 1, 1)
+                dtToDate.Value = New Date(ThisYear, ThisMonth - 1, Date.DaysInMonth(ThisYear, ThisMonth - 1))
             Case 7 'LAST WEEK & THIS WEEK
                 dtFromDate.Value = DateAdd(DateInterval.Day, ThisDOW - 7, Today)
                 dtToDate.Value = DateAdd(DateInterval.Day, ThisDOW + 6, Today)

@@ -105,10 +105,9 @@ Public Class FVehicleReportTrips
         If cboPeriod.SelectedIndex = 5 Then '"THIS MONTH"
             MonthNo = Month(Today)
             DaysInMonth = Date.DaysInMonth(Year(Today), Month(Today))
-            ' These date strings are built day first, and CDate reads them using the current
-            ' culture's date order.
-            DateTimePicker1.Value = CDate("1/" & MonthNo & "/" & Year(Today))
-            DateTimePicker2.Value = CDate(DaysInMonth & "/" & MonthNo & "/" & Year(Today))
+            ' The dates are built from their parts, so they do not depend on the culture's date format.
+            DateTimePicker1.Value = New Date(Year(Today), MonthNo, 1)
+            DateTimePicker2.Value = New Date(Year(Today), MonthNo, DaysInMonth)
             DateTimePicker1.Enabled = False
             DateTimePicker2.Enabled = False
         Else
@@ -124,8 +123,8 @@ Public Class FVehicleReportTrips
                 YearNo = Year(Today) - 1
             End If
             DaysInMonth = Date.DaysInMonth(Year(Today), MonthNo - 1)
-            DateTimePicker1.Value = CDate("1/" & MonthNo - 1 & "/" & YearNo)
-            DateTimePicker2.Value = CDate(DaysInMonth & "/" & MonthNo - 1 & "/" & YearNo)
+            DateTimePicker1.Value = New Date(YearNo, MonthNo - 1, 1)
+            DateTimePicker2.Value = New Date(YearNo, MonthNo - 1, DaysInMonth)
             DateTimePicker1.Enabled = False
             DateTimePicker2.Enabled = False
         Else
