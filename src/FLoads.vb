@@ -56,6 +56,7 @@ Public Class FLoads
                 xForm.BookingKey = GridView1.GetFocusedRowCellValue("BookingKey")
                 xForm.BookingType = 2
                 xForm.ShowDialog()
+                xForm.Dispose()
 
             Case Else
 
@@ -63,6 +64,7 @@ Public Class FLoads
                 xForm.BookingKey = GridView1.GetFocusedRowCellValue("BookingKey")
                 xForm.BookingType = 2
                 xForm.ShowDialog()
+                xForm.Dispose()
 
         End Select
 
@@ -79,6 +81,7 @@ Public Class FLoads
                 xForm.BookingKey = GridView1.GetFocusedRowCellValue("BookingKey")
                 xForm.BookingType = 2
                 xForm.ShowDialog()
+                xForm.Dispose()
 
             Case Else
 
@@ -86,6 +89,7 @@ Public Class FLoads
                 xForm.BookingKey = GridView1.GetFocusedRowCellValue("BookingKey")
                 xForm.BookingType = 2
                 xForm.ShowDialog()
+                xForm.Dispose()
 
         End Select
 

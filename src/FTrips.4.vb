@@ -208,6 +208,7 @@ Partial Public Class FTrips
                 NewForm.BookingKey = GridView1.GetFocusedRowCellValue("BookingKey")
                 NewForm.BookingType = 2
                 NewForm.ShowDialog()
+                NewForm.Dispose()
 
             Case Else
 
@@ -215,6 +216,7 @@ Partial Public Class FTrips
                 NewForm.BookingKey = GridView1.GetFocusedRowCellValue("BookingKey")
                 NewForm.BookingType = 2
                 NewForm.ShowDialog()
+                NewForm.Dispose()
 
         End Select
 
