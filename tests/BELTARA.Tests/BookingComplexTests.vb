@@ -221,6 +221,7 @@ Public Class BookingComplexTests
         BookingTests.Complete(bookings, key)
         Dim listed As New List(Of Object)
         Dim preview As String() = Nothing
+        Dim markAfterReload = True
         Dim seen = Ui.Answering(Sub() bookings.BtnInvoicing.PerformClick(),
                                 Later(Of FInvoicing)(Sub(i)
                                                          i.LookUpCustomer.EditValue = Customer
@@ -230,6 +231,9 @@ Public Class BookingComplexTests
                                                          Next
                                                          i.BtnPrint.PerformClick()
                                                          listed.Add(i.BtnMarkAsInvoiced.Enabled)
+                                                         ' A reloaded list is marked only once it is printed or exported again.
+                                                         i.BtnGetCompletedBookings.PerformClick()
+                                                         markAfterReload = i.BtnMarkAsInvoiced.Enabled
                                                          i.BtnExport.PerformClick()
                                                          Dim window = Application.OpenForms.Cast(Of Form)().Last(Function(w) w.Text = "Print Preview")
                                                          preview = window.Controls.Find("Pages", True).Single().Text.Split(ChrW(10))
@@ -240,6 +244,7 @@ Public Class BookingComplexTests
         Dim count = listed.Count - 1
         Assert.That(listed, Has.Member(key))
         Assert.AreEqual(True, listed.Last())
+        Assert.IsFalse(markAfterReload)
         Assert.AreEqual("NORTHWIND FREIGHT CO", preview(0))
         Assert.That(preview, Has.Some.StartsWith(key & ChrW(9) & Customer & ChrW(9) & "CINV" & Tag))
         Assert.AreEqual({"Info: 0 Uninvoiced Bookings Found!", "Info: " & count & " Items marked as invoiced"}, seen)

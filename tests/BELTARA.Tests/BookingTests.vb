@@ -295,7 +295,7 @@ Public Class BookingTests
         Dim bookings = OpenBookings()
         Dim key = NewBooking(bookings, "FINANCE" & Tag)
         Dim lines As New List(Of Object)
-        OpenBooking(bookings, key,
+        Dim seen = OpenBooking(bookings, key,
                     Sub(f)
                         f.MnuAddCostRevenueItem.PerformClick()
                         f.GridView3.FocusedRowHandle = 1
@@ -314,6 +314,8 @@ Public Class BookingTests
                                                c.LookUpCustomerSupplier.EditValue = Customer
                                                c.BtnAddDescription.PerformClick()
                                                c.LookUpDescription.EditValue = "FUEL " & Tag
+                                               c.TxtAmount.Text = ""
+                                               c.BtnSave.PerformClick()
                                                c.TxtAmount.Text = "80"
                                                c.BtnSave.PerformClick()
                                            End Sub),
@@ -323,6 +325,7 @@ Public Class BookingTests
                                                           d.TxtDescription.Text = "FUEL " & Tag
                                                           d.BtnSave.PerformClick()
                                                       End Sub),
+                    DialogResult.OK,
                     Later(Of FCostUse)(Sub(u)
                                            u.TxtInvoiceReference.Text = "INV" & Tag
                                            u.BtnSave.PerformClick()
@@ -333,6 +336,7 @@ Public Class BookingTests
                                            End Sub),
                     DialogResult.OK, DialogResult.OK)
         Assert.AreEqual({"HAULAGE 300.00 ", "FUEL " & Tag & " -80.00 INV" & Tag, 0}, lines)
+        Assert.That(seen, Has.Member(": Please enter a valid amount."))
         Assert.AreEqual(0, Query("DALRIVIO_Select_BookingCostRevenue", "@BookingKey", key).Rows.Count)
     End Sub
 
@@ -425,6 +429,9 @@ Public Class BookingTests
         Focus(bookings, locked)
         Assert.That(Ui.Answering(Sub() bookings.MnuDeleteBooking.PerformClick()), Has.Member("Stop: This Booking has been completed and invoiced and therefore CANNOT be deleted!"))
         Assert.AreEqual(1, Query("DALRIVIO_Select_Booking_List", "@BookingKey", locked).Rows.Count)
+        ' With no booking listed, Delete does nothing.
+        Ui.Answering(Sub() Focus(bookings, 0))
+        Assert.IsEmpty(Ui.Answering(Sub() bookings.MnuDeleteBooking.PerformClick()))
     End Sub
 
     <Test>

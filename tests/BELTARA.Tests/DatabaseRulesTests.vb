@@ -63,7 +63,11 @@ Public Class DatabaseRulesTests
         ' Delivered to the depot: the collection price of the collection postcode's zone (LS11 -> LS, zone 3).
         Assert.AreEqual(90, Rate(700, "LS11 5AB", "DN40 3JP").Rate)
         ' A hazardous load adds 15.
-        Assert.AreEqual(190, Rate(1200, "DN41 8DD", "KA26 9JN", 1).Rate)
+        Dim hazardous = Rate(1200, "DN41 8DD", "KA26 9JN", 1)
+        Assert.AreEqual(190, hazardous.Rate)
+        ' The same calculator prices the next load afresh.
+        hazardous.CalculateRate(1200, "DN41 8DD", "KA26 9JN")
+        Assert.AreEqual(175, hazardous.Rate)
         Dim overweight = Rate(30000, "DN41 8DD", "KA26 9JN")
         Assert.AreEqual(0, overweight.Rate)
         Assert.AreEqual("Weight invalid - must be greater than 0 and be no more than a full load", overweight.Message)
@@ -77,6 +81,7 @@ Public Class DatabaseRulesTests
         Dim unknown = Rate(1200, "DN41 8DD", "ZZ99 9ZZ")
         Assert.AreEqual(0, unknown.Rate)
         Assert.AreEqual("No rate found based on Postcode", unknown.Message)
+        Assert.AreEqual("Please make sure you pass in the Collection Postcode, and Delivery Postcode", Rate(1200, Nothing, "KA26 9JN").Message)
     End Sub
 
 End Class

@@ -273,8 +273,10 @@ Public Class DirectoryUsersTests
         users.GridView1.FocusedRowHandle = RowOf(users.GridView1, "UserKey", userKey)
         Ui.Answering(Sub() users.TsmAddToGroup.PerformClick(),
             Dialog(Of FUserAddToGroup)(Sub(f)
-                                           f.GridView3.FocusedRowHandle = RowOf(f.GridView3, "GroupName", group)
+                                           ' A click on the grid with no group picked adds the user to none.
                                            Raise(f.gcUserGroups, "OnClick")
+                                           seen.AddRange(Ui.Answering(Sub() f.btnSave.PerformClick(), DialogResult.OK))
+                                           f.GridView3.FocusedRowHandle = RowOf(f.GridView3, "GroupName", group)
                                            seen.AddRange(Ui.Answering(Sub() f.btnSave.PerformClick(), DialogResult.OK))
                                        End Sub))
         CollectionAssert.AreEqual({group}, Column(users.GridView2, "GroupMember"))
@@ -283,7 +285,7 @@ Public Class DirectoryUsersTests
 
         seen.AddRange(Ui.Answering(Sub() users.TsmRemoveUserFromGroup.PerformClick(), DialogResult.OK))
         Assert.AreEqual(0, users.GridView2.RowCount)
-        CollectionAssert.AreEqual({"Info: Group Added Successfully", "Info: User Successfully added to Group", "Info: User Removed From Group!"}, seen)
+        CollectionAssert.AreEqual({"Info: Group Added Successfully", "Info: Please select a group.", "Info: User Successfully added to Group", "Info: User Removed From Group!"}, seen)
         parent.Dispose()
     End Sub
 
