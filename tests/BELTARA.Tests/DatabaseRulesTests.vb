@@ -1,4 +1,4 @@
-' Rules of ClsDALRIVIOUtilities and RateCalculator that rest on the database (J58 for the rates).
+' Rules of ClsDALRIVIOUtilities and RateCalculator that rest on the database.
 Public Class DatabaseRulesTests
 
     Private ReadOnly Utils As New ClsDALRIVIOUtilities

@@ -1,6 +1,6 @@
 Imports DevExpress.XtraGrid.Views.Grid
 
-' The Directory, Locations and Users screens (J46-J51), opened from FParent's side menu or as their
+' The Directory, Locations and Users screens, opened from FParent's side menu or as their
 ' callers open them, on entries, users and groups that the tests add through the screens.
 Public Class DirectoryUsersTests
 
@@ -77,7 +77,7 @@ Public Class DirectoryUsersTests
 
     <Test>
     Public Sub DirectoryAddsAnEntryAndListsByCountry()
-        ' J46: new entry (town lookup), the country filter, reset and save columns.
+        ' New entry (town lookup), the country filter, reset and save columns.
         Ui.SignIn()
         Dim parent As New FParent
         Dim directory = Screen(Of FDirectory)(parent, parent.btnDirectory)
@@ -113,7 +113,7 @@ Public Class DirectoryUsersTests
 
     <Test>
     Public Sub DirectoryEditsAnEntryAndKeepsItsCustomerFavourite()
-        ' J46: edit from the list (double-click); the favourite box is loaded, so saving keeps it.
+        ' Edit from the list (double-click); the favourite box is loaded, so saving keeps it.
         Ui.SignIn()
         Dim name = "FAVOURITE " & Unique()
         NewEntry(name)
@@ -138,7 +138,7 @@ Public Class DirectoryUsersTests
 
     <Test>
     Public Sub DirectoryPickerHandsTheChosenEntryToItsCaller()
-        ' J46: the booking forms open FDirectory in mode 3 to pick an address.
+        ' The booking forms open FDirectory in mode 3 to pick an address.
         Ui.SignIn()
         Dim name = "PICKED " & Unique()
         Dim key = NewEntry(name)
@@ -190,7 +190,7 @@ Public Class DirectoryUsersTests
 
     <Test>
     Public Sub LocationsListCountriesAndTowns()
-        ' J47 (the town lookup picker is used in DirectoryAddsAnEntryAndListsByCountry).
+        ' The town lookup picker is used in DirectoryAddsAnEntryAndListsByCountry.
         Ui.SignIn()
         Dim parent As New FParent
         Dim locations = Screen(Of FLocations)(parent, parent.btnLocations)
@@ -202,7 +202,7 @@ Public Class DirectoryUsersTests
 
     <Test>
     Public Sub UsersScreenFiltersUsersAndShowsGroupsAndMembers()
-        ' J48: the active filter, "Member of" for the focused user and a clicked group's members.
+        ' The active filter, "Member of" for the focused user and a clicked group's members.
         Ui.SignIn()
         Procedure("DALRIVIO_Update_UserStatus", "@UserKey", NewUser("INACTIVE " & Unique()), "@IsActive", False)
         Dim parent As New FParent
@@ -225,7 +225,7 @@ Public Class DirectoryUsersTests
 
     <Test>
     Public Sub UsersScreenAddsAUserAndEditsIt()
-        ' J49 as an administrator.
+        ' As an administrator.
         Ui.SignIn()
         Dim parent As New FParent
         Dim users = Screen(Of FUsers)(parent, parent.btnUsers)
@@ -254,7 +254,7 @@ Public Class DirectoryUsersTests
 
     <Test>
     Public Sub AdministratorAddsAGroupAndChangesItsMembers()
-        ' J50: add a group, add a user to it, remove the user again.
+        ' Add a group, add a user to it, remove the user again.
         Ui.SignIn()
         Dim group = "GROUP" & Unique()
         Dim userKey = NewUser("MEMBER " & group)
@@ -291,7 +291,7 @@ Public Class DirectoryUsersTests
 
     <Test>
     Public Sub UsersAreMadeInactiveAndActiveAgain()
-        ' J51; the support user (key 2) among the selection is left as it is.
+        ' The support user (key 2) among the selection is left as it is.
         Ui.SignIn()
         Dim surname = "STATUS " & Unique()
         Dim keys = {NewUser(surname), NewUser(surname)}

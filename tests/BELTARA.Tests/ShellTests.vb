@@ -89,7 +89,6 @@ Public Class ShellTests
         Return Enumerable.Range(0, form.GridView1.RowCount).Select(Function(r) CInt(form.GridView1.GetRowCellValue(r, "LoadKey"))).ToList()
     End Function
 
-    ' J1
     <Test>
     Public Sub LoginFillsTheRememberedEmailAndPassword()
         UseStandIns()
@@ -105,7 +104,7 @@ Public Class ShellTests
         Next
     End Sub
 
-    ' J2: the licence stand-in refuses every sign-in. Application.Exit closes and disposes every open
+    ' The licence stand-in refuses every sign-in. Application.Exit closes and disposes every open
     ' form, so the login window being disposed after the 4th refusal is the program ending. Under Mono
     ' it also posts a quit message that would end the next message loop: a pump takes it.
     <Test>
@@ -133,7 +132,7 @@ Public Class ShellTests
         Assert.IsTrue(login.IsDisposed)
     End Sub
 
-    ' J3: no browser here, so the reset page's address (a setting) names a script that notes its start.
+    ' No browser here, so the reset page's address (a setting) names a script that notes its start.
     <Test>
     Public Sub ForgotPasswordLinkOpensTheResetPage()
         Dim script = Path.Combine(Path.GetTempPath(), "open-reset-page.sh")
@@ -154,7 +153,6 @@ Public Class ShellTests
         Assert.IsTrue(File.Exists(started))
     End Sub
 
-    ' J4
     <Test>
     Public Sub EachSideMenuButtonShowsItsScreenInTheWindow()
         Dim parent = OpenParent()
@@ -183,7 +181,6 @@ Public Class ShellTests
         parent.Dispose()
     End Sub
 
-    ' J5
     <Test>
     Public Sub MenuCollapsesAndExpandsWithTheCompanyLogo()
         Dim parent = OpenParent()
@@ -200,7 +197,7 @@ Public Class ShellTests
         parent.Dispose()
     End Sub
 
-    ' J6: the Event cell's colour is read from the screen after the grid has drawn it.
+    ' The Event cell's colour is read from the screen after the grid has drawn it.
     <Test>
     Public Sub NotificationsFlyoutColoursItsEventsAndAnswersItsButtons()
         Dim parent = OpenParent()
@@ -234,7 +231,7 @@ Public Class ShellTests
         parent.Dispose()
     End Sub
 
-    ' J7: closing ends the program the same way as J2 (Application.Exit), after the session is cleared;
+    ' Closing ends the program the same way as a refused sign-in (Application.Exit), after the session is cleared;
     ' the grids of a screen shown before are disposed without a word.
     <Test>
     Public Sub ClosingTheMainWindowClearsTheSession()
@@ -256,7 +253,6 @@ Public Class ShellTests
         Assert.AreEqual(0, Application.OpenForms.Count)
     End Sub
 
-    ' J8
     <Test>
     Public Sub TripScheduleOpensOnlyForTheTwoNamedAddresses()
         Dim parent = OpenParent()
@@ -271,7 +267,7 @@ Public Class ShellTests
         parent.Dispose()
     End Sub
 
-    ' J9: Save writes the user's settings file, so the defaults are put back at the end.
+    ' Save writes the user's settings file, so the defaults are put back at the end.
     <Test>
     Public Sub SettingsScreenShowsAndSavesThePreferencesTheScreensRead()
         Dim parent = OpenParent()
@@ -302,7 +298,7 @@ Public Class ShellTests
         End Try
     End Sub
 
-    ' J1, J9: what the program saves (Remember Me, the Settings screen) is there at the next start, and
+    ' What the program saves (Remember Me, the Settings screen) is there at the next start, and
     ' what it did not set keeps its default (each start an application domain on the program's config).
     <Test>
     Public Sub SavedSettingsAreThereAtTheNextStart()
@@ -326,7 +322,7 @@ Public Class ShellTests
         AppDomain.CurrentDomain.SetData("read", New String() {Global.BELTARA.My.Settings.DefaultBookingViewer, Global.BELTARA.My.Settings.MyCountryCustomsCode})
     End Sub
 
-    ' J10: weeks start on the FirstDayOfWeek setting (Monday by default).
+    ' Weeks start on the FirstDayOfWeek setting (Monday by default).
     <Test>
     Public Sub DashboardShowsThreeWeeksAndRefreshesTodaysCounts()
         Dim parent = OpenParent()
@@ -349,7 +345,7 @@ Public Class ShellTests
         parent.Dispose()
     End Sub
 
-    ' J10's rules: each count is its day's, by status; the tick shows when all of a day's loads are
+    ' The dashboard's rules: each count is its day's, by status; the tick shows when all of a day's loads are
     ' delivered (as it did before, for the other loads of that day).
     <Test>
     Public Sub DashboardCountsEachDayByStatusAndTicksDaysAllDelivered()
@@ -378,7 +374,6 @@ Public Class ShellTests
         parent.Dispose()
     End Sub
 
-    ' J11 and J12's view booking
     <Test>
     Public Sub UndeliveredLoadsOfAChosenDateShowInFLoads()
         Dim parent = OpenParent()
@@ -408,7 +403,7 @@ Public Class ShellTests
         parent.Dispose()
     End Sub
 
-    ' J12: a load on no trip is refused; delivered loads leave the list, even when none are left.
+    ' A load on no trip is refused; delivered loads leave the list, even when none are left.
     <Test>
     Public Sub MarkingLoadsDeliveredRefusesLoadsOnNoTripAndReloadsTheList()
         Dim parent = OpenParent()
@@ -438,7 +433,7 @@ Public Class ShellTests
         parent.Dispose()
     End Sub
 
-    ' J13: the announcements page is outside; its address (a setting) points at a blank page here.
+    ' The announcements page is outside; its address (a setting) points at a blank page here.
     <Test>
     Public Sub ViewUpdateDetailsOpensTheAnnouncements()
         Dim parent = OpenParent()

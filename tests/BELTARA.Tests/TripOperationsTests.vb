@@ -5,7 +5,6 @@ Imports DevExpress.XtraTreeList.Nodes
 ' no trip before each test. The screen, its set-up and helpers are TripsTests'.
 Partial Public Class TripsTests
 
-    ' J36
     <Test>
     Public Sub AssignsTheSelectedLoadsToNewOwnAndThirdPartyTripsAndTakesThemOff()
         Dim tripKey = OpsLoadsOnANewTrip()
@@ -57,7 +56,6 @@ Partial Public Class TripsTests
         Assert.AreEqual("02", Left(trip.GetDisplayText(0), 2))
     End Sub
 
-    ' J37
     <Test>
     Public Sub PrintsTheHaulageNoteAndEmailsItToTheCarrier()
         Search(2, "TO-OPS")
@@ -77,7 +75,6 @@ Partial Public Class TripsTests
         StringAssert.Contains("HaulageNote_" & loadKey & ".txt", mail)
     End Sub
 
-    ' J38
     <Test>
     Public Sub TripMenuOpensTheTripManagerPrintsTheManifestAndSendsTheTripToTheVehicle()
         Dim tripKey = OpsLoadsOnANewTrip()
@@ -121,7 +118,6 @@ Partial Public Class TripsTests
         Assert.AreEqual(3, VehicleTrips().Single(Function(r) r("TripKey") = tripKey)("TripStatus"))
     End Sub
 
-    ' J39
     <Test>
     Public Sub VehicleAndSubContractorReportsListTheWeeksLoads()
         Dim report = Function(menu As ToolStripMenuItem) As String()
@@ -142,7 +138,6 @@ Partial Public Class TripsTests
         Assert.AreEqual({"NORTHWIND HAULAGE LIMITED", "TRIPTEST CARRIER LTD", "1", "TT-IMP-002"}, report(Trips.mnuHaulierStatistics))
     End Sub
 
-    ' J40
     <Test>
     Public Sub TripReportsListAndViewTheTripsAndDeleteAnEmptyOne()
         Dim emptyTrip = AddTrip(1, "TT01 ART")
@@ -195,7 +190,6 @@ Partial Public Class TripsTests
         Assert.IsTrue(left.Count = kept.Length AndAlso left.All(Function(n) n > 0))
     End Sub
 
-    ' J41
     <Test>
     Public Sub SubContractorCostsPrintEachHauliersCostsForThePeriod()
         Trips.cboPeriod.SelectedIndex = 9

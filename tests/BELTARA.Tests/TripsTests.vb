@@ -31,7 +31,6 @@ Public Class TripsTests
         Parent.Dispose()
     End Sub
 
-    ' J30
     <Test>
     Public Sub OpensWithPeriodsCustomersAndTheVehicleGroups()
         Assert.AreEqual(10, Trips.cboPeriod.Items.Count)
@@ -47,7 +46,6 @@ Public Class TripsTests
         Assert.IsTrue(Trips.dtFromDate.Enabled)
     End Sub
 
-    ' J31
     <Test>
     Public Sub TreeDrillsDownFromAGroupToATripsLoads()
         Dim artic = Child(DoubleClick(Root("MY ARTICS")), "  TT01 ART")
@@ -73,7 +71,6 @@ Public Class TripsTests
         Assert.AreEqual({"Info: No Loads Found for this trip!"}, seen)
     End Sub
 
-    ' J32
     <Test>
     Public Sub FindsLoadsByTripBookingOrCustomerReference()
         Search(2, "tt-exp")
@@ -115,7 +112,6 @@ Public Class TripsTests
         Assert.IsTrue(Column("DestinationCustomsCode").All(Function(c) c = "GB") AndAlso Column("OriginCustomsCode").All(Function(c) c <> "GB"))
     End Sub
 
-    ' J33
     <Test>
     Public Sub SavesAndRestoresColumnsAndPrintsTheGrid()
         Dim layout = IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments), "DALRIVIO TMS", "Columns", "Tripsgridlayout.xml")
@@ -148,7 +144,6 @@ Public Class TripsTests
         Assert.AreEqual({"Info: No Loads Found!"}, Ui.Answering(Sub() Trips.BtnPrintShuntList.PerformClick(), DialogResult.OK))
     End Sub
 
-    ' J34
     <Test>
     Public Sub OpensTheRowsBookingAndLoad()
         Global.BELTARA.My.Settings.DefaultBookingViewer = "SIMPLE (Single Item)"
@@ -165,7 +160,6 @@ Public Class TripsTests
                          "Load Viewer (Editing Load: " & Trips.GridView1.GetRowCellValue(0, "LoadKey") & ")"}, opened)
     End Sub
 
-    ' J35
     <Test>
     Public Sub MarksTheRowsLoadCollectedThenDelivered()
         Search(2, "TT-EXP")
