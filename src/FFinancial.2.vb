@@ -113,7 +113,7 @@ Partial Public Class FFinancial
 
         End If
 
-        If cboPeriod.SelectedIndex = 7 Then '("Last Week-To-Date")
+        If cboPeriod.SelectedIndex = 7 Then '("Last Week & This Week")
             intDay_Of_Week = 1 - DateAndTime.Weekday(Today, FirstDayOfWeek.Sunday)
             DtFromDate.Value = DateAdd(DateInterval.Day, intDay_Of_Week - 7, Today())
             ' From last week's Sunday to this week's Saturday, which covers 14 days.
@@ -125,7 +125,7 @@ Partial Public Class FFinancial
 
         End If
 
-        If cboPeriod.SelectedIndex = 8 Then '("This Week-To-Date")
+        If cboPeriod.SelectedIndex = 8 Then '("This Week & Next Week")
             intDay_Of_Week = 1 - DateAndTime.Weekday(Today, FirstDayOfWeek.Sunday)
             DtFromDate.Value = DateAdd(DateInterval.Day, intDay_Of_Week, Today())
             ' From this week's Sunday plus 13 days, which also covers two full weeks.
