@@ -85,7 +85,7 @@ Partial Public Class FTrips
 
     ''' <summary>
     ''' Reads the shown loads again after one was changed. A trip's loads bound by the tree's
-    ''' double-click (FTrips.3.vb) are read again by the trip of the focused row.
+    ''' double-click (FTrips.TreeDoubleClick.vb) are read again by the trip of the focused row.
     ''' </summary>
     Private Sub RefreshLoadList()
 

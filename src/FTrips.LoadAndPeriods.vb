@@ -139,7 +139,7 @@ Partial Public Class FTrips
 
     ''' <summary>
     ''' Adds the tree's groups. Their texts are the ones the tree's double-click matches
-    ''' (FTrips.3.vb), so they must stay exactly as written here.
+    ''' (FTrips.TreeDoubleClick.vb), so they must stay exactly as written here.
     ''' </summary>
     Private Sub CreateRootNodes(tl As DevExpress.XtraTreeList.TreeList)
 

@@ -1,4 +1,0 @@
-Partial Class FDashboard
-    Inherits System.Windows.Forms.Form
-
-End Class

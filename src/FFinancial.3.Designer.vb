@@ -1,4 +1,0 @@
-Partial Class FFinancial
-    Inherits DevExpress.XtraEditors.XtraForm
-
-End Class
