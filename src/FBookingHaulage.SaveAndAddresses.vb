@@ -376,7 +376,7 @@ Partial Public Class FBookingHaulage
         End If
     End Sub
 
-    Private Sub ChHazardous_CheckedChanged(sender As Object, e As EventArgs) Handles ceHazardous.CheckedChanged
+    Private Sub CeHazardous_CheckedChanged(sender As Object, e As EventArgs) Handles ceHazardous.CheckedChanged
         If ceHazardous.Checked = True Then
             ' A hazardous load shows in orange, RGB 255,128,0. Unticking the box sets the text
             ' back to white.

@@ -200,7 +200,7 @@ Partial Public Class FBookingHaulageSimple
     End Sub
 
 
-    Private Sub ChHazardous_CheckedChanged(sender As Object, e As EventArgs) Handles ceHazardous.CheckedChanged
+    Private Sub CeHazardous_CheckedChanged(sender As Object, e As EventArgs) Handles ceHazardous.CheckedChanged
         If ceHazardous.Checked = True Then
             ' Orange marks a hazardous load; white restores the unchecked look.
             ceHazardous.ForeColor = Color.FromArgb(255, 128, 0)

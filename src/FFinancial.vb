@@ -238,7 +238,7 @@ Partial Public Class FFinancial
 
     End Sub
 
-    Private Sub BtnRefreshStats_Click(sender As Object, e As EventArgs) Handles btnRefreshSummary.Click
+    Private Sub BtnRefreshSummary_Click(sender As Object, e As EventArgs) Handles btnRefreshSummary.Click
 
         Cursor.Current = Cursors.WaitCursor
 

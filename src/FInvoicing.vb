@@ -89,7 +89,7 @@ Public Class FInvoicing
 
     End Sub
 
-    Private Sub BtnRefresh_Click(sender As Object, e As EventArgs) Handles BtnGetCompletedBookings.Click
+    Private Sub BtnGetCompletedBookings_Click(sender As Object, e As EventArgs) Handles BtnGetCompletedBookings.Click
 
         SelectCompletedBookings()
         BtnMarkAsInvoiced.Enabled = False

@@ -8,7 +8,7 @@ Partial Public Class FTrips
     ''' Double-clicking drills down one level: a group node lists vehicles or carriers, a vehicle or
     ''' carrier lists recent trips, and a trip fills gcLoads with its loads.
     ''' </summary>
-    Private Sub TreeList1_DoubleClick(sender As System.Object, e As System.EventArgs) Handles tlVehicles.DoubleClick
+    Private Sub TlVehicles_DoubleClick(sender As System.Object, e As System.EventArgs) Handles tlVehicles.DoubleClick
 
         Cursor.Current = Cursors.WaitCursor
 
