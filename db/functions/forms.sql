@@ -1,5 +1,5 @@
--- The procedures that the forms of issue 4 call (FTripSchedule, FBookingDocuments, FLoad,
--- FCostRevenueDescription, FTripManager, XInvoiceList); the booking forms, FBookings, FTrips, FInvoicing, the directory
+-- The procedures that FTripSchedule, FBookingDocuments, FLoad, FCostRevenueDescription, FTripManager and
+-- XInvoiceList call; the booking forms, FBookings, FTrips, FInvoicing, the directory
 -- forms and others call some of them too. Conventions: db/schema.sql. Inside a function a parameter is
 -- written with the function's name in front, because a column of the same name would win.
 
