@@ -157,17 +157,16 @@ Public Class FCostRevenue
             Dim data As New clsDALRIVIOData
             SourceTable = data.SelectData(My.Settings.LiveConnectionString, "DALRIVIO_Select_Directory_List", paramaters)
         End If
-        ' On an empty result the list and the selection are cleared.
-        If SourceTable.Rows.Count = 0 Then
-            LookUpCustomerSupplier.Properties.DataSource = Nothing
-            LookUpCustomerSupplier.EditValue = Nothing
-        End If
         If SourceTable.Rows.Count <> 0 Then
             LookUpCustomerSupplier.Properties.DataSource = SourceTable
             LookUpCustomerSupplier.Properties.DisplayMember = "Name"
             ' EditValue holds the name, which SelectCostRevenueItem relies on when it restores a
             ' stored line.
             LookUpCustomerSupplier.Properties.ValueMember = "Name"
+        Else
+            ' On an empty result the list and the selection are cleared.
+            LookUpCustomerSupplier.Properties.DataSource = Nothing
+            LookUpCustomerSupplier.EditValue = Nothing
         End If
     End Sub
 
