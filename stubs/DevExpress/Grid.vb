@@ -1469,7 +1469,8 @@ Namespace DevExpress.XtraGrid.Views.Grid
             RaiseEvent DoubleClick(Me, e)
         End Sub
 
-        ''' <summary>A right click on a row focuses it first (so a context menu acts on that row).</summary>
+        ''' <summary>A right click on a row focuses it first (so a context menu acts on that row); while no row is
+        ''' focused, any click on a row focuses it.</summary>
         Private Sub Grid_MouseDown(sender As Object, e As MouseEventArgs)
             Dim h = Grid.HitTest(e.X, e.Y)
             If e.Button = MouseButtons.Right Then
