@@ -93,10 +93,10 @@ Partial Public Class FBookingHaulage
         SQLParamaters.Rows.Add("@BookingKey", BookingKey)
 
         Dim clsDALRIVIOData As New clsDALRIVIOData
-        ' Loads are looked up by BookingKey, so any load on the booking blocks deleting this item.
+        ' The booking's loads are read, and only a load made from this item blocks deleting it.
         Dim dt As DataTable = clsDALRIVIOData.SelectData(My.Settings.LiveConnectionString, "DALRIVIO_Select_Loads", SQLParamaters)
 
-        If dt.Rows.Count > 0 Then
+        If dt.Select("BookingItemKey = " & BookingItemKey).Length > 0 Then
             MessageBox.Show("This Item is assigned to a Load, you must delete the load before deleting this Item!", "Stop", MessageBoxButtons.OK, MessageBoxIcon.Error)
         Else
             SQLParamaters = New DataTable

@@ -526,9 +526,9 @@ Partial Public Class FBookingHaulage
 
             If ReturnTable.Rows.Count <> 0 Then
 
-                ' Only the first row returned by DALRIVIO_Select_Loads is read here, and a status
-                ' below 4 means that load is not yet delivered.
-                StatusKey = CType(ReturnTable.Rows(0)("LoadStatus"), Integer)
+                ' The lowest status of the booking's loads is read here, and a status below 4
+                ' means a load is not yet delivered.
+                StatusKey = CType(ReturnTable.Compute("Min(LoadStatus)", ""), Integer)
 
                 If StatusKey < 4 Then
                     MessageBox.Show("Cannot Complete - Load Not Yet Delivered!")

@@ -385,10 +385,10 @@ Partial Public Class FBookingHaulageSimple
             Dim LoadStatus As Integer
 
             DT = AccessDB.SelectData(My.Settings.LiveConnectionString, "DALRIVIO_Select_Loads", ParamList)
-            ' Only the first load is checked, and the box is cleared on every path where loads
-            ' exist.
+            ' The lowest status of the booking's loads is checked, and the box is cleared on
+            ' every path where loads exist.
             If DT.Rows.Count > 0 Then
-                LoadStatus = DT.Rows(0)("LoadStatus")
+                LoadStatus = DT.Compute("Min(LoadStatus)", "")
                 ' A status below 4 means the load is not yet delivered.
                 If LoadStatus < 4 Then
                     MessageBox.Show("Cannot Complete - Load Not Yet Delivered!")

@@ -24,9 +24,9 @@ Partial Public Class FBookingHaulageSimple
 
             Me.Text = "Booking (NEW)"
 
-            rgLoadType.Properties.Items(0).Value = False
-            rgLoadType.Properties.Items(1).Value = False
-            rgLoadType.Properties.Items(2).Value = False
+            rgLoadType.Properties.Items(0).Value = 1
+            rgLoadType.Properties.Items(1).Value = 2
+            rgLoadType.Properties.Items(2).Value = 3
             ' The red trips icon is set only when no load status text is present.
             If TxtLoadStatus.Text = "" Then PeLoadStatus.Image = ImageCollection1.Images.Item("icon_trips_red.png")
             'Is this load editable - no for new load

@@ -48,8 +48,7 @@ Public Class FCostRevenue
                 paramaters.Columns.Add("Name", GetType(System.String))
                 paramaters.Columns.Add("Value", GetType(System.Object))
                 paramaters.Rows.Add("@CostRevenueTypeKey", CostRevenueTypeKey)
-                ' ValueMember is Name, so the key is read from the selected row rather than from
-                ' EditValue.
+                ' The key is read from the selected row, the one whose DirectoryKey is EditValue.
                 paramaters.Rows.Add("@CustomerSupplierKey", LookUpCustomerSupplier.GetColumnValue("DirectoryKey"))
                 paramaters.Rows.Add("@BookingKey", BookingKey)
                 paramaters.Rows.Add("@DescriptionKey", LookUpDescription.GetColumnValue("DescriptionKey"))
@@ -160,9 +159,9 @@ Public Class FCostRevenue
         If SourceTable.Rows.Count <> 0 Then
             LookUpCustomerSupplier.Properties.DataSource = SourceTable
             LookUpCustomerSupplier.Properties.DisplayMember = "Name"
-            ' EditValue holds the name, which SelectCostRevenueItem relies on when it restores a
-            ' stored line.
-            LookUpCustomerSupplier.Properties.ValueMember = "Name"
+            ' EditValue holds the key, so entries that share a name stay apart; SelectCostRevenueItem
+            ' restores a stored line by its key.
+            LookUpCustomerSupplier.Properties.ValueMember = "DirectoryKey"
         Else
             ' On an empty result the list and the selection are cleared.
             LookUpCustomerSupplier.Properties.DataSource = Nothing
@@ -204,7 +203,7 @@ Public Class FCostRevenue
             End If
             ' The type is locked in edit mode because both lookups depend on it.
             CboxCostRevenueType.Enabled = False
-            LookUpCustomerSupplier.EditValue = SourceTable.Rows(0).Item("Name")
+            LookUpCustomerSupplier.EditValue = SourceTable.Rows(0).Item("CustomerSupplierKey")
             LookUpDescription.EditValue = SourceTable.Rows(0).Item("Description")
             ' A stored cost is already negative and keeps its sign when saved again.
             TxtAmount.Text = SourceTable.Rows(0).Item("LocalAmount")

@@ -14,7 +14,7 @@ Public Class FTools
 
     ReadOnly FTPServer As String = "203.0.113.10"
     ReadOnly FTPUser As String = "ediuser@ftp.example"
-    ReadOnly FTPPassword As String = "<FTP_PASSWORD>"
+    ReadOnly FTPPassword As String = My.Settings.FtpPassword
     ReadOnly RemoteFTPDirectory As String = "/incoming"
     ''' <summary>
     ''' Ends with a backslash, so a file name can be appended directly.
@@ -460,7 +460,7 @@ Public Class FTools
         Dim FTPServer As String = "203.0.113.20"
         Dim Port As String = "8524"
         Dim UserName As String = "ediuser"
-        Dim PassWord As String = "<SFTP_KEY_PASSPHRASE>"
+        Dim PassWord As String = My.Settings.SftpKeyPassphrase
         Dim KeyLocation As String = "C:\SFTP\private.ppk"
 
         Dim list As String() = Nothing
@@ -489,7 +489,7 @@ Public Class FTools
         Dim FTPServer As String = "203.0.113.20"
         Dim Port As String = "8524"
         Dim UserName As String = "ediuser"
-        Dim PassWord As String = "<SFTP_KEY_PASSPHRASE>"
+        Dim PassWord As String = My.Settings.SftpKeyPassphrase
         Dim KeyLocation As String = "C:\SFTP\private.ppk"
 
         Dim fileitems As Rebex.Net.SftpItemCollection = Nothing

@@ -120,11 +120,10 @@ Public Class FVehicle
             ParameterTable.Rows.Add("@VehicleMake", TxtMake.EditValue)
             ParameterTable.Rows.Add("@VehicleModel", TxtModel.EditValue)
             ParameterTable.Rows.Add("@VehicleColor", TxtColor.EditValue)
-            ' CInt runs outside the Try, so non-numeric year or MPG text throws out of this
-            ' handler instead of reaching the error e-mail. CInt rounds halves to even: "12.5"
-            ' gives 12 and "13.5" gives 14.
-            ParameterTable.Rows.Add("@VehicleYear", CInt(TxtYear.EditValue))
-            ParameterTable.Rows.Add("@VehicleMPG", CInt(TxtMPG.EditValue))
+            ' Val reads an empty year or MPG as 0, the boxes' default. CInt rounds halves to even:
+            ' "12.5" gives 12 and "13.5" gives 14.
+            ParameterTable.Rows.Add("@VehicleYear", CInt(Val(TxtYear.EditValue)))
+            ParameterTable.Rows.Add("@VehicleMPG", CInt(Val(TxtMPG.EditValue)))
             ' ValueMember is the description, so the key is read from the selected row's
             ' VehicleTypeKey column rather than from EditValue.
             ParameterTable.Rows.Add("@VehicleType", LookUpVehicleType.GetColumnValue("VehicleTypeKey"))
@@ -151,8 +150,8 @@ Public Class FVehicle
             ParameterTable.Rows.Add("@VehicleMake", TxtMake.EditValue)
             ParameterTable.Rows.Add("@VehicleModel", TxtModel.EditValue)
             ParameterTable.Rows.Add("@VehicleColor", UCase(TxtColor.EditValue))
-            ParameterTable.Rows.Add("@VehicleYear", CInt(TxtYear.EditValue))
-            ParameterTable.Rows.Add("@VehicleMPG", CInt(TxtMPG.EditValue))
+            ParameterTable.Rows.Add("@VehicleYear", CInt(Val(TxtYear.EditValue)))
+            ParameterTable.Rows.Add("@VehicleMPG", CInt(Val(TxtMPG.EditValue)))
             ParameterTable.Rows.Add("@VehicleType", LookUpVehicleType.GetColumnValue("VehicleTypeKey"))
             ParameterTable.Rows.Add("@DefaultDriverKey", LookUpDriver.GetColumnValue("UserKey"))
             ParameterTable.Rows.Add("@Comment", txtNotes.EditValue)

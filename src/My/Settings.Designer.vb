@@ -462,6 +462,30 @@ Namespace My
                 Me("AnnouncementsUrl") = value
             End Set
         End Property
+        
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("<FTP_PASSWORD>"),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+        Public Property FtpPassword() As String
+            Get
+                Return CType(Me("FtpPassword"),String)
+            End Get
+            Set
+                Me("FtpPassword") = value
+            End Set
+        End Property
+        
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("<SFTP_KEY_PASSPHRASE>"),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+        Public Property SftpKeyPassphrase() As String
+            Get
+                Return CType(Me("SftpKeyPassphrase"),String)
+            End Get
+            Set
+                Me("SftpKeyPassphrase") = value
+            End Set
+        End Property
     End Class
 End Namespace
 

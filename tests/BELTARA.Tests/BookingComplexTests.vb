@@ -255,16 +255,42 @@ Public Class BookingComplexTests
     ' The rules the jobs rest on.
 
     <Test>
-    Public Sub AnItemIsNotDeletedWhileTheBookingHasLoads()
+    Public Sub AnItemIsNotDeletedWhileALoadIsMadeFromIt()
         Dim bookings = OpenBookings()
         Dim key = 0
         Dim seen = NewBooking(bookings, "CKEEP" & Tag, Sub(f)
                                                                        key = f.BookingKey
                                                                        AddItemAndLoad(f)
                                                                        f.MnuDeleteItem.PerformClick()
-                                                                   End Sub, ItemSaved(), LoadSaved())
-        Assert.AreEqual("Stop: This Item is assigned to a Load, you must delete the load before deleting this Item!", seen.Last())
-        Assert.AreEqual(1, Query("DALRIVIO_Select_BookingItem_List", "@BookingKey", key).Rows.Count)
+                                                                       ' A second item, with no load, goes.
+                                                                       f.mnuAddItem.PerformClick()
+                                                                       f.GridView1.FocusedRowHandle = 1
+                                                                       f.MnuDeleteItem.PerformClick()
+                                                                   End Sub, ItemSaved(), LoadSaved(), DialogResult.OK, ItemSaved())
+        Assert.That(seen, Has.Member("Stop: This Item is assigned to a Load, you must delete the load before deleting this Item!"))
+        Assert.AreEqual({Query("DALRIVIO_Select_Loads", "@BookingKey", key).Rows(0)("BookingItemKey")},
+                        Query("DALRIVIO_Select_BookingItem_List", "@BookingKey", key).Rows.Cast(Of DataRow)().Select(Function(r) r("BookingItemKey")))
+    End Sub
+
+    <Test>
+    Public Sub BookingCompleteIsRefusedWhileAnyLoadIsUndelivered()
+        Dim bookings = OpenBookings()
+        Dim key = 0
+        NewBooking(bookings, "CWAIT" & Tag, Sub(f)
+                                                            key = f.BookingKey
+                                                            AddItemAndLoad(f)
+                                                            f.mnuCreateLoad.PerformClick()
+                                                        End Sub, ItemSaved(), LoadSaved(), LoadSaved())
+        LoadOnTrip(key)
+        Dim ticked As New List(Of Boolean)
+        Dim seen = OpenBooking(bookings, key, Sub(f)
+                                                  f.GridView2.FocusedRowHandle = 0
+                                                  f.MnuMarkAsDelivered.PerformClick()
+                                                  Raise(f.CeBookingComplete, "OnClick")
+                                                  ticked.Add(f.CeBookingComplete.Checked)
+                                              End Sub, DialogResult.OK, DialogResult.OK)
+        Assert.AreEqual(": Cannot Complete - Load Not Yet Delivered!", seen.Last())
+        Assert.AreEqual({False}, ticked)
     End Sub
 
     <Test>

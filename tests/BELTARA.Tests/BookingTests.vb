@@ -294,6 +294,9 @@ Public Class BookingTests
     Public Sub AddsUsesEditsAndDeletesCostRevenueLines()
         Dim bookings = OpenBookings()
         Dim key = NewBooking(bookings, "FINANCE" & Tag)
+        Dim customerKey = Query("DALRIVIO_Select_BookingCostRevenue", "@BookingKey", key).Rows(0)("CustomerSupplierKey")
+        ' A second supplier of the same name, the one picked below.
+        Dim supplierKey = Query("DALRIVIO_Insert_Directory", "@Name", Customer, "@IsSupplier", True).Rows(0)(0)
         Dim lines As New List(Of Object)
         Dim seen = OpenBooking(bookings, key,
                     Sub(f)
@@ -304,6 +307,7 @@ Public Class BookingTests
                         f.MnuEditCostRevenueItem.PerformClick()
                         For r = 0 To f.GridView3.RowCount - 1
                             lines.Add(f.GridView3.GetRowCellValue(r, "Description") & " " & f.GridView3.GetRowCellValue(r, "LocalAmount") & " " & f.GridView3.GetRowCellValue(r, "InvoiceReference"))
+                            lines.Add(f.GridView3.GetRowCellValue(r, "CustomerSupplierKey"))
                         Next
                         f.MnuDeleteCostRevenueItem.PerformClick()
                         f.MnuDeleteCostRevenueItem.PerformClick()
@@ -311,7 +315,7 @@ Public Class BookingTests
                     End Sub,
                     Later(Of FCostRevenue)(Sub(c)
                                                c.CboxCostRevenueType.EditValue = "COST"
-                                               c.LookUpCustomerSupplier.EditValue = Customer
+                                               c.LookUpCustomerSupplier.EditValue = supplierKey
                                                c.BtnAddDescription.PerformClick()
                                                c.LookUpDescription.EditValue = "FUEL " & Tag
                                                c.TxtAmount.Text = ""
@@ -335,7 +339,7 @@ Public Class BookingTests
                                                c.BtnSave.PerformClick()
                                            End Sub),
                     DialogResult.OK, DialogResult.OK)
-        Assert.AreEqual({"HAULAGE 300.00 ", "FUEL " & Tag & " -80.00 INV" & Tag, 0}, lines)
+        Assert.AreEqual({"HAULAGE 300.00 ", customerKey, "FUEL " & Tag & " -80.00 INV" & Tag, supplierKey, 0}, lines)
         Assert.That(seen, Has.Member(": Please enter a valid amount."))
         Assert.AreEqual(0, Query("DALRIVIO_Select_BookingCostRevenue", "@BookingKey", key).Rows.Count)
     End Sub
@@ -479,10 +483,15 @@ Public Class BookingTests
                                                      click(f)
                                                      click(f)
                                                  End Sub, DialogResult.OK))
-        Query("DALRIVIO_Update_Load_Delete", "@LoadKey", Query("DALRIVIO_Select_Loads", "@BookingKey", key).Rows(0)("LoadKey"))
+        ' A second load of the item, not yet delivered, holds the booking back.
+        Query("DALRIVIO_Insert_Load", "@BookingItemKey", Query("DALRIVIO_Select_Loads", "@BookingKey", key).Rows(0)("BookingItemKey"))
         seen.AddRange(OpenBooking(bookings, key, click, DialogResult.OK))
-        Assert.AreEqual({": Cannot Complete - Load Not Yet Delivered!", ": Booking Locked", "Info: Cannot Complete - Loads Not Yet Created!"}, seen)
-        Assert.AreEqual({False, True, True, False}, ticked)
+        For Each load As DataRow In Query("DALRIVIO_Select_Loads", "@BookingKey", key).Rows
+            Query("DALRIVIO_Update_Load_Delete", "@LoadKey", load("LoadKey"))
+        Next
+        seen.AddRange(OpenBooking(bookings, key, click, DialogResult.OK))
+        Assert.AreEqual({": Cannot Complete - Load Not Yet Delivered!", ": Booking Locked", ": Cannot Complete - Load Not Yet Delivered!", "Info: Cannot Complete - Loads Not Yet Created!"}, seen)
+        Assert.AreEqual({False, True, True, False, False}, ticked)
     End Sub
 
     <Test>

@@ -78,9 +78,16 @@ Public Class VehicleTests
     End Function
 
     ''' <summary>Runs the steps on the dialog once the answering timer's tick is over, so that the
-    ''' message boxes they open are answered too.</summary>
+    ''' message boxes they open are answered too; a step that throws closes the dialog, so the
+    ''' test fails on what it did not see instead of waiting.</summary>
     Private Shared Function OnDialog(steps As Action(Of FVehicle)) As Action(Of Form)
-        Return Sub(f) f.BeginInvoke(New MethodInvoker(Sub() steps(CType(f, FVehicle))))
+        Return Sub(f) f.BeginInvoke(New MethodInvoker(Sub()
+                                                          Try
+                                                              steps(CType(f, FVehicle))
+                                                          Catch
+                                                              f.Close()
+                                                          End Try
+                                                      End Sub))
     End Function
 
     ''' <summary>Fills the details dialog as a user does: a vehicle with this registration, or a virtual
@@ -130,10 +137,12 @@ Public Class VehicleTests
         Dim seen = Ui.Answering(Sub() screen.BtnAddVehicle.PerformClick(),
                                 OnDialog(Sub(v)
                                              Fill(v, reg)
+                                             v.TxtYear.Text = ""
                                              v.btnSave.PerformClick()
                                          End Sub), DialogResult.OK, DialogResult.OK)
         CollectionAssert.AreEqual({"Info: Vehicle Saved Successfully!", "Info: Vehicle added successfully!"}, seen)
         Dim row = RowOf(screen, reg)
+        Assert.AreEqual(0, screen.GridView1.GetRowCellValue(row, "VehicleYear"))
         Assert.AreEqual("TEST DRIVER", screen.GridView1.GetRowCellValue(row, "DriverName"))
         Assert.AreEqual("ARTIC", screen.GridView1.GetRowCellValue(row, "VehicleTypeDescription"))
 
@@ -143,12 +152,14 @@ Public Class VehicleTests
                             OnDialog(Sub(v)
                                          shown = v.txtVehicleReg.Text & "/" & v.LookUpVehicleType.Text & "/" & v.LookUpDriver.Text
                                          v.TxtColor.Text = "BLUE"
+                                         v.TxtMPG.Text = ""
                                          v.btnSave.PerformClick()
                                      End Sub), DialogResult.OK)
         Assert.AreEqual(reg & "/ARTIC/TEST DRIVER", shown)
         CollectionAssert.AreEqual({"Info: Vehicle Updated Successfully!"}, seen)
         row = RowOf(screen, reg)
         Assert.AreEqual("BLUE", screen.GridView1.GetRowCellValue(row, "VehicleColor"))
+        Assert.AreEqual(0, screen.GridView1.GetRowCellValue(row, "VehicleMPG"))
         Assert.AreEqual("TEST DRIVER", screen.GridView1.GetRowCellValue(row, "DriverName"))
         screen.ParentForm.Dispose()
     End Sub
