@@ -78,17 +78,16 @@ Public Class VehicleTests
     End Function
 
     ''' <summary>Runs the steps on the dialog once the answering timer's tick is over, so that the
-    ''' message boxes they open are answered too; a step that throws closes the dialog, so the
-    ''' test fails on what it did not see instead of waiting.</summary>
+    ''' message boxes they open are answered too; a step that throws closes the dialog and fails the
+    ''' test (BookingTests.Later).</summary>
     Private Shared Function OnDialog(steps As Action(Of FVehicle)) As Action(Of Form)
-        Return Sub(f) f.BeginInvoke(New MethodInvoker(Sub()
-                                                          Try
-                                                              steps(CType(f, FVehicle))
-                                                          Catch
-                                                              f.Close()
-                                                          End Try
-                                                      End Sub))
+        Return BookingTests.Later(steps)
     End Function
+
+    <TearDown>
+    Public Sub ReportDialogFailure()
+        Call New BookingTests().CloseParent()
+    End Sub
 
     ''' <summary>Fills the details dialog as a user does: a vehicle with this registration, or a virtual
     ''' one with this description.</summary>
